@@ -3,8 +3,6 @@ Imports ComponentFactory.Krypton.Toolkit
 Partial Public Class Main
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Private Declare Function FreeLibrary Lib "kernel32" (ByVal ModuleHandle As Integer) As Integer
-
     ''' <summary>
     ''' Reads every option from the registry into the controls first, then copies the control values
     ''' into MzRam, so MzRam always gets values the controls accepted.

@@ -86,12 +86,32 @@ Namespace My.Resources
             End Get
         End Property
         
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Bitmap.
+        '</summary>
+        Friend ReadOnly Property CleanUp() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("CleanUp", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
         Friend ReadOnly Property DLL_File() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("DLL File", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Bitmap.
+        '</summary>
+        Friend ReadOnly Property Disk_Defragmenter() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Disk Defragmenter", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -112,6 +132,26 @@ Namespace My.Resources
         Friend ReadOnly Property Hardware() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Hardware", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Icon similar to (Icon).
+        '</summary>
+        Friend ReadOnly Property mzram() As System.Drawing.Icon
+            Get
+                Dim obj As Object = ResourceManager.GetObject("mzram", resourceCulture)
+                Return CType(obj,System.Drawing.Icon)
+            End Get
+        End Property
+        
+        '<summary>
+        '  Looks up a localized resource of type System.Drawing.Bitmap.
+        '</summary>
+        Friend ReadOnly Property MzRamBack1() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MzRamBack1", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
