@@ -238,7 +238,7 @@ Partial Public Class Main
             ' Checked_Upd limits the automatic update launch to once per process; this call does
             ' not wait for the updater.
             If Checked_Upd = True Then
-            ElseIf My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Start_Updates", "0") = "1" Then
+            ElseIf My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "CheckForUpdates", "0") = "1" Then
                 Shell(Application.StartupPath & "\MzUltimateToolsUpdater.exe -" & Application.ProductName & " -" & Application.ProductVersion & " -" & MzRam._Languuage_ & "?", AppWinStyle.Hide, False)
                 Checked_Upd = True
             End If

@@ -78,8 +78,8 @@ Public Class MzRam
     Try
       Dim strs As List(Of String) = New List(Of String)
 
-      For i As Integer = 0 To My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "RecoverNo", "100")
-        For t As Integer = 0 To My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "RecoverMB", "1")
+      For i As Integer = 0 To My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "TryRecover", "100")
+        For t As Integer = 0 To My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "RecoverTries", "1")
           ' Each string is 1,048,576 UTF-16 chars, about 2 MB. The bounds are inclusive, so the
           ' defaults 100 and 1 add 101 × 2 strings.
           strs.Add((New String(ChrW(0), 1048576)))
