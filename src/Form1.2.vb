@@ -3,7 +3,7 @@ Imports Microsoft.Win32
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Timer3_Min_Tick()
+    Private Sub Timer3_Min_Tick() Handles Timer3.Tick
 
         freemem = Int(My.Computer.Info.AvailablePhysicalMemory / 1024 ^ 2)
         ' Percentage of physical memory free, truncated by Int; e.g. 2048 MB free of 8192 MB gives
@@ -42,13 +42,13 @@ Partial Public Class Form1
         fremem = 0
     End Sub
 
-    Private Sub Timer4_PauceBeetwen()
+    Private Sub Timer4_PauceBeetwen() Handles Timer4.Tick
         ' Re-arms the low-memory trigger checked in the Timer3 tick.
         pauce1 = True
         ReduceMemory()
     End Sub
 
-    Private Sub Form1_Close()
+    Private Sub Form1_Close() Handles Me.FormClosing
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "CharFont", ComboBox1.SelectedIndex, RegistryValueKind.DWord)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "CharColor", ComboBox2.SelectedIndex, RegistryValueKind.DWord)
@@ -64,7 +64,7 @@ Partial Public Class Form1
         NotifyIcon1.Visible = False
     End Sub
 
-    Private Sub Form1_Load()
+    Private Sub Form1_Load() Handles Me.Load
 
 
         BackgroundWorker1.RunWorkerAsync()
@@ -143,8 +143,8 @@ Partial Public Class Form1
 
         Try
             everytime = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "UpdEve", "5")
-            ' UpdEve is stored divided down to the control's unit; e.g. 30000 / 6000 = 5.
-            NumericUpDown1.Value = everytime / 6000
+            ' UpdEve is stored in milliseconds and divided down to minutes; e.g. 300000 / 60000 = 5.
+            NumericUpDown1.Value = everytime / 60000
         Catch ex As Exception
             everytime = 30000
             NumericUpDown1.Value = 5
@@ -305,7 +305,7 @@ Partial Public Class Form1
         strtmini = Nothing
     End Sub
 
-    Private Sub form_Show()
+    Private Sub form_Show() Handles Me.Shown
 
         ' All tweak reads share one Try, so the first failure skips every read after it.
         Try

@@ -54,7 +54,7 @@ Partial Public Class Form1
         bm.Dispose()
     End Sub
 
-    Private Sub minimize_Click()
+    Private Sub minimize_Click() Handles Button1.Click
         MinCode()
     End Sub
 
@@ -79,7 +79,7 @@ Partial Public Class Form1
         ReduceMemory()
     End Sub
 
-    Private Sub Button2_Click()
+    Private Sub Button2_Click() Handles Button2.Click
         Dim globrest(5) As String
         Try
             ' The language file is read inside its own Try with an empty Catch. A missing or
@@ -138,7 +138,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button7_Click()
+    Private Sub Button7_Click() Handles Button7.Click
         Dim globrest(5) As String
         Try
             Dim lang As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English")
@@ -223,7 +223,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button8_Click()
+    Private Sub Button8_Click() Handles Button8.Click
         Dim alkeok As String
 
         Try
@@ -381,7 +381,7 @@ Partial Public Class Form1
         MsgBox(alkeok, MsgBoxStyle.Information, "Gartalin Ram Booster")
     End Sub
 
-    Private Sub Button9_Click()
+    Private Sub Button9_Click() Handles Button9.Click
         Timer1.Stop()
         ' The spinner is in seconds, for example 2 gives 2000 ms. UpdInt stores the seconds value,
         ' not milliseconds.
@@ -395,7 +395,7 @@ Partial Public Class Form1
     ''' This only fills the controls with default values. Nothing is written to the registry until
     ''' the settings are saved with Button8.
     ''' </summary>
-    Private Sub Button4_Click()
+    Private Sub Button4_Click() Handles Button4.Click
         Dim alkener As String
 
         Try
@@ -434,20 +434,20 @@ Partial Public Class Form1
         MsgBox(alkener, MsgBoxStyle.Information, "Gartalin Ram Booster")
     End Sub
 
-    Private Sub optimize_Click()
+    Private Sub optimize_Click() Handles ToolStripButton1.Click
         OptimizeMemory()
     End Sub
 
-    Private Sub recover_Click()
+    Private Sub recover_Click() Handles ToolStripButton3.Click
         RecoverMemory()
 
     End Sub
 
-    Private Sub ToolStripButton4_CpuBoost()
+    Private Sub ToolStripButton4_CpuBoost() Handles ToolStripButton2.Click
         CpuBooster()
     End Sub
 
-    Private Sub SmartClick()
+    Private Sub SmartClick() Handles ToolStripButton4.Click
         SmartOptimize()
     End Sub
 
@@ -455,7 +455,7 @@ Partial Public Class Form1
     ''' Timer1_Large_Tick runs once right away so the window shows current values before Timer1's
     ''' first interval elapses.
     ''' </summary>
-    Private Sub NotifyIcon1_MouseDoubleClick()
+    Private Sub NotifyIcon1_MouseDoubleClick() Handles NotifyIcon1.MouseDoubleClick
         Timer3.Stop()
         Timer1_Large_Tick()
         Timer1.Start()
@@ -468,7 +468,7 @@ Partial Public Class Form1
         StatusStrip1.Refresh()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Options()
+    Private Sub ToolStripMenuItem1_Options() Handles ToolStripMenuItem1.Click
         Timer3.Stop()
         Timer1_Large_Tick()
         Timer1.Start()
@@ -480,28 +480,28 @@ Partial Public Class Form1
         Me.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub MemoryOptimizeToolStripMenuItem_Click()
+    Private Sub MemoryOptimizeToolStripMenuItem_Click() Handles MemoryOptimizeToolStripMenuItem.Click
         OptimizeMemory()
     End Sub
 
-    Private Sub RecoverMemoryToolStripMenuItem_Click()
+    Private Sub RecoverMemoryToolStripMenuItem_Click() Handles RecoverMemoryToolStripMenuItem.Click
         RecoverMemory()
 
     End Sub
 
-    Private Sub ToolStripMenuItem2_SmartOpt()
+    Private Sub ToolStripMenuItem2_SmartOpt() Handles ToolStripMenuItem2.Click
         SmartOptimize()
     End Sub
 
-    Private Sub CpuBoostToolStripMenuItem_Click()
+    Private Sub CpuBoostToolStripMenuItem_Click() Handles CpuBoostToolStripMenuItem.Click
         CpuBooster()
     End Sub
 
-    Private Sub exitToolStripMenuItem_Click()
+    Private Sub exitToolStripMenuItem_Click() Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
 
-    Private Sub BackgroundWorker1_DoWork()
+    Private Sub BackgroundWorker1_DoWork() Handles BackgroundWorker1.DoWork
         Try
             perfcounter.CategoryName = "Processor"
             perfcounter.CounterName = "% Processor Time"
@@ -519,13 +519,13 @@ Partial Public Class Form1
     ''' <summary>
     ''' Timer1 starts only after the counter has been configured and primed in DoWork.
     ''' </summary>
-    Private Sub BackgroundWorker1_EndDoWork()
+    Private Sub BackgroundWorker1_EndDoWork() Handles BackgroundWorker1.RunWorkerCompleted
         Timer1.Start()
         BackgroundWorker1.Dispose()
         ReduceMemory()
     End Sub
 
-    Private Sub CheckBox1_NumericUpdown1()
+    Private Sub CheckBox1_NumericUpdown1() Handles CheckBox1.CheckedChanged
         ' This only enables or disables the spinner. Button8 saves its value whether or not the
         ' box is checked.
         If CheckBox1.Checked = True Then
@@ -538,7 +538,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub CheckBox4_NumericUpDown2()
+    Private Sub CheckBox4_NumericUpDown2() Handles CheckBox4.CheckedChanged
         If CheckBox4.Checked = True Then
             NumericUpDown2.Enabled = True
         Else
@@ -546,29 +546,29 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub RadioButton6_Colors()
+    Private Sub RadioButton6_Colors() Handles RadioButton6.CheckedChanged
         GroupBox11.Enabled = True
         DrawPreview()
     End Sub
 
-    Private Sub RadioButton4_GroupFalse()
+    Private Sub RadioButton4_GroupFalse() Handles RadioButton4.CheckedChanged
         GroupBox11.Enabled = False
     End Sub
 
-    Private Sub LinkLabel1_Website()
+    Private Sub LinkLabel1_Website() Handles Panel1.Click
         Process.Start("http://www.vendor.example")
     End Sub
 
-    Private Sub Panel2_Donate()
+    Private Sub Panel2_Donate() Handles Panel2.Click
         Process.Start("http://www.vendor.example/Donate.html")
     End Sub
 
-    Private Sub Panel4_Help()
+    Private Sub Panel4_Help() Handles Panel4.Click
         Dim StartupPath As String = Application.StartupPath()
         Process.Start(StartupPath & "\Help.chm")
     End Sub
 
-    Private Sub ComboBox1_Font()
+    Private Sub ComboBox1_Font() Handles ComboBox1.SelectedIndexChanged
 
         ' The index order must match the order of the ComboBox1 items. An index outside 0 to 3
         ' leaves fontN unchanged. The preview font is only created and disposed; only the family
@@ -595,7 +595,7 @@ Partial Public Class Form1
         DrawPreview()
     End Sub
 
-    Private Sub ComboBox2_Colour()
+    Private Sub ComboBox2_Colour() Handles ComboBox2.SelectedIndexChanged
         ' Brushes.* are shared system brushes, so vourtsa must never be disposed. An index outside
         ' 0 to 5 keeps the previous brush.
         If ComboBox2.SelectedIndex = 0 Then
@@ -614,7 +614,7 @@ Partial Public Class Form1
         DrawPreview()
     End Sub
 
-    Private Sub NumericUpDown1_Size()
+    Private Sub NumericUpDown1_Size() Handles NumericUpDown12.ValueChanged
         ' The size is read from NumericUpDown12. ComboBox1_Font is then rerun so the preview
         ' redraws with the new size.
         megethos = NumericUpDown12.Value

@@ -55,6 +55,32 @@ Partial Public Class Form1
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
     Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents Button3 As System.Windows.Forms.Button
+    Private cputime As Integer
+    Private freemem As Long
+    Private totalmem As Long
+    Private vitfree As Long
+    Private vitmem As Long
+    Private HowManyRam As Long
+    Private NoOptimizations As Integer
+    Private trykeep As Integer
+    Private tryincrease As Integer
+    Private everytime As Integer
+    Private autoopti As Integer
+    Private pauce1 As Boolean = True
+    Private ramcpu As Boolean
+    Private cpuon As Boolean
+    Private obeep As Boolean
+    Private Rams(5) As String
+    Private globs(5) As String
+    Private Status(4) As String
+    Private xmlDoc As New System.Xml.XmlDocument
+    Private perfcounter As New PerformanceCounter
+    Private fontN As String = "Arial"
+    Private megethos As Single = 8
+    Private vourtsa As Brush = Brushes.Black
+    Private Declare Function EmptyWorkingSet Lib "psapi.dll" (ByVal hProcess As IntPtr) As Integer
+    Private Declare Function SetProcessWorkingSetSize Lib "kernel32" (ByVal hProcess As IntPtr, ByVal dwMinimumWorkingSetSize As IntPtr, ByVal dwMaximumWorkingSetSize As IntPtr) As Integer
+    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Integer
 
     ''' <summary>
     ''' Refreshes the readings, bars, chart and low-memory label on every tick. It then may trigger
