@@ -300,7 +300,8 @@ Partial Public Class Form1
         strtmini = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "SrtMini", "0")
         If strtmini = 1 Then
             CheckBox9.Checked = True
-            Call MinCode()
+            ' Runs once the window is shown: hiding it inside Load does not last.
+            Me.BeginInvoke(New MethodInvoker(AddressOf MinCode))
         End If
         strtmini = Nothing
     End Sub

@@ -1,5 +1,6 @@
 Imports System.Threading
 Imports System.Xml
+Imports Process = MzRAMBooster.ShellProcess
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

@@ -74,7 +74,7 @@ Partial Public Class Form1
     Private globs(5) As String
     Private Status(4) As String
     Private xmlDoc As New System.Xml.XmlDocument
-    Private perfcounter As New PerformanceCounter
+    Private perfcounter As New ReopenablePerformanceCounter
     Private fontN As String = "Arial"
     Private megethos As Single = 8
     Private vourtsa As Brush = Brushes.Black

@@ -1,6 +1,7 @@
 Imports System.Diagnostics
 Imports System.Xml
 Imports Microsoft.Win32
+Imports Process = MzRAMBooster.ShellProcess
 
 Partial Public Class Main
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm

@@ -1,0 +1,35 @@
+' Stand-in for one member that fails under Mono: a closed System.Diagnostics.PerformanceCounter
+' throws on every later NextValue there, while on the .NET Framework it opens again on the next
+' reading, which Form1 relies on after it closes its counter (going to the tray, the CPU check).
+' It holds a PerformanceCounter and passes on the members that Form1 calls.
+Public Class ReopenablePerformanceCounter
+    Private ReadOnly Counter As New PerformanceCounter
+
+    Public WriteOnly Property CategoryName() As String
+        Set(ByVal value As String)
+            Counter.CategoryName = value
+        End Set
+    End Property
+
+    Public WriteOnly Property CounterName() As String
+        Set(ByVal value As String)
+            Counter.CounterName = value
+        End Set
+    End Property
+
+    Public WriteOnly Property InstanceName() As String
+        Set(ByVal value As String)
+            Counter.InstanceName = value
+        End Set
+    End Property
+
+    Public Function NextValue() As Single
+        Return Counter.NextValue()
+    End Function
+
+    Public Sub Close()
+        Counter.Close()
+        ' Naming the category again makes Mono open the counter on the next reading.
+        Counter.CategoryName = Counter.CategoryName
+    End Sub
+End Class

@@ -1,0 +1,285 @@
+Imports System.IO
+Imports System.Reflection
+Imports Microsoft.Win32
+Imports MzRAMBooster.My
+
+''' <summary>Form1's jobs, through its default instance as the program opens it.</summary>
+Public Class Form1Tests
+
+    Private Shared ReadOnly TotalMB As Long = Int(New Devices.ComputerInfo().TotalPhysicalMemory / 1048576)
+
+    ''' <summary>Shows a new Form1 (the default instance comes back new after Close).</summary>
+    Private Shared Function Opened() As Form1
+        Dim f As Form1 = MyProject.Forms.Form1
+        f.Show()
+        Dim worker As ComponentModel.BackgroundWorker = Member(f, "BackgroundWorker1")
+        Do
+            Ui.Pump(200)
+        Loop While worker.IsBusy
+        Return f
+    End Function
+
+    ''' <summary>A private field or WithEvents control of Form1.</summary>
+    Private Shared Function Member(ByVal f As Form1, ByVal name As String) As Object
+        Dim p As PropertyInfo = GetType(Form1).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+        If p IsNot Nothing Then Return p.GetValue(f)
+        Return GetType(Form1).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+    End Function
+
+    Private Shared Sub SetMember(ByVal f As Form1, ByVal name As String, ByVal value As Object)
+        GetType(Form1).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, value)
+    End Sub
+
+    Private Shared Function CallMember(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    ''' <summary>Brings a tab to the front, as a click on it does, so its buttons can be clicked.</summary>
+    Private Shared Sub Tab(ByVal f As Form1, ByVal page As TabPage)
+        CType(Member(f, "TabControl1"), TabControl).SelectedTab = page
+        Ui.Pump(100)
+    End Sub
+
+    Private Shared Function Count(ByVal f As Form1) As String
+        Return f.Label25.Text.Split(" "c).Last()
+    End Function
+
+    <Fact>
+    Public Sub StartShowsTheTotalPhysicalMemory()
+        Ui.Run(Sub()
+                   Dim f As Form1 = Opened()
+                   Assert.Equal("Total:  " & TotalMB & " MB", f.Label1.Text)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StartTakesCaptionsAndSettingsAndObeysOptimizeOnStartAndStartInTray()
+        Ui.Run(Sub()
+                   Registry.SetValue(Ui.Key, "UpdInt", 3, RegistryValueKind.DWord)
+                   Registry.SetValue(Ui.Key, "OptSrt", 1, RegistryValueKind.DWord)
+                   Registry.SetValue(Ui.Key, "SrtMini", 1, RegistryValueKind.DWord)
+                   Dim f As Form1 = Opened()
+                   Assert.Equal("Options", f.TabPage2.Text)
+                   Assert.Equal("Status: memory is OK", f.Label29.Text)
+                   Assert.Equal(3D, CType(Member(f, "NumericUpDown6"), NumericUpDown).Value)
+                   Assert.Equal(3000, CType(Member(f, "Timer1"), Timer).Interval)
+                   Assert.True(f.CheckBox3.Checked)
+                   Assert.Equal("1", Count(f))
+                   Assert.True(f.CheckBox9.Checked)
+                   Assert.True(CType(Member(f, "NotifyIcon1"), NotifyIcon).Visible)
+                   Assert.False(f.ShowInTaskbar)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Timer1RefreshesTheReadingsAndTheChart()
+        Ui.Run(Sub()
+                   Dim f As Form1 = Opened()
+                   Dim chart As List(Of Single) = GetType(TrackingControl).GetField("L", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.TrackingControl1)
+                   Dim before As Integer = chart.Count
+                   f.Label6.Text = ""
+                   Ui.Pump(2500)
+                   Assert.EndsWith(" %", f.Label6.Text)
+                   Assert.True(chart.Count > before)
+                   Assert.StartsWith("Gartalin Ram Booster  [", f.Text)
+                   Assert.EndsWith(" MB Free]", f.Text)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OptimizeRecoverAndSmartOptimizeCountFromToolbarAndTrayMenu()
+        Ui.Run(Sub()
+                   Dim f As Form1 = Opened()
+                   f.ToolStripButton1.PerformClick()
+                   Assert.Equal("1", Count(f))
+                   Assert.Matches("^Memory freed \(MB\): \d+$", f.Label14.Text)
+                   f.MemoryOptimizeToolStripMenuItem.PerformClick()
+                   f.ToolStripButton3.PerformClick()
+                   f.RecoverMemoryToolStripMenuItem.PerformClick()
+                   f.ToolStripButton4.PerformClick()
+                   f.ToolStripMenuItem2.PerformClick()
+                   Assert.Equal("6", Count(f))
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CpuBoostRunsRundll32FromToolbarAndTrayMenu()
+        Ui.Run(Sub()
+                   Dim f As Form1 = Opened()
+                   f.ToolStripButton2.PerformClick()
+                   f.CpuBoostToolStripMenuItem.PerformClick()
+                   Assert.StartsWith("Gartalin Ram Booster  [", f.Text)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SendToTrayDrawsTheNumberIconAndComesBack()
+        Ui.Run(Sub()
+                   Dim f As Form1 = Opened()
+                   Dim tray As NotifyIcon = Member(f, "NotifyIcon1")
+                   f.RadioButton6.Checked = True
+                   f.Button1.PerformClick()
+                   Assert.False(f.Visible)
+                   Assert.True(tray.Visible)
+                   Assert.Same(f.Icon, tray.Icon)
+                   Assert.True(CType(Member(f, "Timer3"), Timer).Enabled)
+                   CallMember(f, "Timer3_Min_Tick")
+                   Assert.NotSame(f.Icon, tray.Icon)
+                   Assert.StartsWith("Free memory: ", tray.Text)
+                   CallMember(f, "NotifyIcon1_MouseDoubleClick")
+                   Assert.True(f.Visible)
+                   Assert.False(tray.Visible)
+                   Assert.True(CType(Member(f, "Timer1"), Timer).Enabled)
+                   f.Button1.PerformClick()
+                   f.ToolStripMenuItem1.PerformClick()
+                   Assert.True(f.Visible)
+                   Assert.Same(f.TabPage2, CType(Member(f, "TabControl1"), TabControl).SelectedTab)
+                   f.ExitToolStripMenuItem.PerformClick()
+                   Assert.True(f.IsDisposed)
+                   Assert.Equal(1, Registry.GetValue(Ui.Key, "Iconidio", 0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ApplySavesTheOptionsAndANewWindowShowsThem()
+        Ui.Run(Sub()
+                   Dim f As Form1 = Opened()
+                   Tab(f, f.TabPage2)
+                   Dim answers As List(Of String) = Ui.Answering(Sub() f.Button4.PerformClick())
+                   Assert.Equal({"Gartalin Ram Booster"}, answers)
+                   Assert.Equal(120D, f.NumericUpDown1.Value)
+                   f.CheckBox4.Checked = False
+                   Assert.False(f.NumericUpDown2.Enabled)
+                   Ui.Answering(Sub() f.Button8.PerformClick())
+                   Assert.Equal(7200000, Registry.GetValue(Ui.Key, "UpdEve", 0))
+                   Assert.Equal(0, Registry.GetValue(Ui.Key, "OptCpu", 1))
+                   Assert.NotNull(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "MzRamBooster", Nothing))
+                   Tab(f, f.TabPage1)
+                   CType(Member(f, "NumericUpDown6"), NumericUpDown).Value = 4
+                   f.Button9.PerformClick()
+                   Assert.Equal(4, Registry.GetValue(Ui.Key, "UpdInt", 0))
+                   Assert.Equal(4000, CType(Member(f, "Timer1"), Timer).Interval)
+                   f.Close()
+                   ' Small fills and no start in the tray for the new window.
+                   Registry.SetValue(Ui.Key, "OptUp", 2, RegistryValueKind.DWord)
+                   Registry.SetValue(Ui.Key, "OptSrt", 0, RegistryValueKind.DWord)
+                   Registry.SetValue(Ui.Key, "SrtMini", 0, RegistryValueKind.DWord)
+                   f = Opened()
+                   Assert.Equal(120D, f.NumericUpDown1.Value)
+                   Assert.True(f.CheckBox1.Checked)
+                   Dim every As Timer = Member(f, "Timer2")
+                   Assert.True(every.Enabled)
+                   Assert.Equal(7200000, every.Interval)
+                   Assert.Equal(18D, f.NumericUpDown13.Value)
+                   Assert.Equal(18 * 60000, CType(Member(f, "Timer4"), Timer).Interval)
+                   Assert.False(f.CheckBox4.Checked)
+                   Assert.True(f.CheckBox2.Checked)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TweaksAndCpuApplyWriteTheSystemValuesThatShownReadsBack()
+        Ui.Run(Sub()
+                   Dim f As Form1 = Opened()
+                   Tab(f, f.TabPage3)
+                   f.CheckBox5.Checked = True
+                   f.CheckBox7.Checked = True
+                   f.CheckBox11.Checked = False
+                   f.NumericUpDown7.Value = 3100
+                   f.NumericUpDown9.Value = 4100
+                   Assert.Equal({"Gartalin Ram Booster"}, Ui.Answering(Sub() f.Button7.PerformClick()))
+                   Tab(f, f.TabPage5)
+                   f.RadioButton2.Checked = True
+                   f.NumericUpDown11.Value = 512
+                   Assert.Equal({"Gartalin Ram Booster"}, Ui.Answering(Sub() f.Button2.PerformClick()))
+                   f.Close()
+                   f = Opened()
+                   Assert.True(f.CheckBox5.Checked)
+                   Assert.True(f.CheckBox7.Checked)
+                   Assert.False(f.CheckBox11.Checked)
+                   Assert.Equal(3100D, f.NumericUpDown7.Value)
+                   Assert.Equal(4100D, f.NumericUpDown9.Value)
+                   Assert.True(f.RadioButton2.Checked)
+                   Assert.Equal(512D, f.NumericUpDown11.Value)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TrayTabChoicesDrawThePreviewAndAreRestoredOnStart()
+        Ui.Run(Sub()
+                   Dim f As Form1 = Opened()
+                   f.RadioButton6.Checked = True
+                   Assert.True(f.GroupBox11.Enabled)
+                   f.ComboBox1.SelectedIndex = 2
+                   f.ComboBox2.SelectedIndex = 3
+                   f.NumericUpDown12.Value = 10
+                   Assert.Equal("Tahoma", Member(f, "fontN"))
+                   Assert.Same(Brushes.Red, Member(f, "vourtsa"))
+                   Assert.Equal(10.0F, Member(f, "megethos"))
+                   f.Close()
+                   f = Opened()
+                   Assert.Equal(2, f.ComboBox1.SelectedIndex)
+                   Assert.Equal(3, f.ComboBox2.SelectedIndex)
+                   Assert.Equal(10D, f.NumericUpDown12.Value)
+                   Assert.True(f.RadioButton6.Checked)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LanguageDialogListsTheFilesAndLoadsTheChosenOne()
+        Dim folder As String = Path.Combine(Windows.Forms.Application.StartupPath, "Languages")
+        Dim test As String = Path.Combine(folder, "Test.xml")
+        File.WriteAllText(test, File.ReadAllText(Path.Combine(folder, "English.xml")) _
+                          .Replace("<Sys>System information</Sys>", "<Sys>Systeem</Sys>") _
+                          .Replace("<By>Gartalin Ultimate Tools</By>", "<By>Tester</By>"))
+        Try
+            Ui.Run(Sub()
+                       Dim f As Form1 = Opened()
+                       f.Button3.PerformClick()
+                       Dim d As Dialog1 = MyProject.Forms.Dialog1
+                       Dim item As ListViewItem = d.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Test")
+                       Assert.Equal("Tester", item.SubItems(1).Text)
+                       Assert.Equal(2, d.ListView1.Items.Count)
+                       item.Selected = True
+                       d.Button1.PerformClick()
+                       Assert.Equal("Systeem", f.TabPage1.Text)
+                       Assert.Equal("Test", Registry.GetValue(Ui.Key, "Language", ""))
+                       f.Close()
+                   End Sub)
+        Finally
+            File.Delete(test)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WebsiteDonateAndHelpAreHandedToTheBrowser()
+        Dim log As String = Path.GetTempFileName()
+        Dim browser As String = log & ".sh"
+        File.WriteAllText(browser, "#!/bin/sh" & vbLf & "echo ""$@"" >> " & log & vbLf)
+        Process.Start("chmod", "+x " & browser).WaitForExit()
+        Environment.SetEnvironmentVariable("BROWSER", browser)
+        Ui.Run(Sub()
+                   Dim f As Form1 = Opened()
+                   For Each p As Panel In {f.Panel1, f.Panel2, f.Panel4}
+                       CallMember(p, "OnClick", EventArgs.Empty)
+                   Next
+                   f.Close()
+               End Sub)
+        Dim clock As Stopwatch = Stopwatch.StartNew()
+        Do While File.ReadAllLines(log).Length < 3 AndAlso clock.ElapsedMilliseconds < 10000
+            Threading.Thread.Sleep(100)
+        Loop
+        Dim lines() As String = File.ReadAllLines(log)
+        Assert.Contains("http://www.vendor.example", lines)
+        Assert.Contains("http://www.vendor.example/Donate.html", lines)
+        Assert.Contains(lines, Function(l) l.EndsWith("Help.chm") AndAlso File.Exists(l))
+    End Sub
+End Class
