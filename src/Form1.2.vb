@@ -16,7 +16,7 @@ Partial Public Class Form1
         ' Timer1 stays stopped after this tick unless OptimizeMemory runs below, because only that
         ' path calls Timer1.Start.
         Timer1.Stop()
-        ' pauce1 is cleared after an automatic optimization and set again only by the Timer4 tick,
+        ' pauce1 is cleared as an automatic optimization starts and set again only by the Timer4 tick,
         ' so this runs at most once per Timer4 interval while free memory is below trykeep (MB).
         If pauce1 = True AndAlso freemem < trykeep Then
             If ramcpu = True Then
@@ -28,12 +28,12 @@ Partial Public Class Form1
                 ' With the CPU option on, the optimization is skipped while CPU load is at or
                 ' above the threshold, and pauce1 stays True so a later tick can retry.
                 If cputime < intValueToGet Then
-                    OptimizeMemory()
                     pauce1 = False
+                    OptimizeMemory()
                 End If
             Else
-                OptimizeMemory()
                 pauce1 = False
+                OptimizeMemory()
             End If
         End If
         If RadioButton6.Checked = True Then

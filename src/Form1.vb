@@ -118,8 +118,8 @@ Partial Public Class Form1
             Label29.ForeColor = Color.Navy
             Label29.Text = Status(4)
         End If
-        ' pauce1 arms a one-shot automatic free. It is cleared here once OptimizeMemory runs, so
-        ' it will not fire again on later ticks.
+        ' pauce1 arms a one-shot automatic free. It is cleared here before OptimizeMemory runs,
+        ' which calls this tick again, so it will not fire again on that or later ticks.
         If pauce1 = True Then
 
 
@@ -133,14 +133,14 @@ Partial Public Class Form1
                     ' If CPU load is at or above the limit, pauce1 stays set and the check repeats
                     ' on the next tick.
                     If cputime < CPUval Then
-                        Call OptimizeMemory()
                         pauce1 = False
+                        Call OptimizeMemory()
 
                     End If
                 Else
 
-                    Call OptimizeMemory()
                     pauce1 = False
+                    Call OptimizeMemory()
                 End If
 
             End If

@@ -282,4 +282,90 @@ Public Class Form1Tests
         Assert.Contains("http://www.vendor.example/Donate.html", lines)
         Assert.Contains(lines, Function(l) l.EndsWith("Help.chm") AndAlso File.Exists(l))
     End Sub
+
+    ' The rules and error paths the jobs rest on.
+
+    <Fact>
+    Public Sub StatusLineFollowsTheFreeMemoryBands()
+        Ui.Run(Sub()
+                   Dim f As Form1 = Opened()
+                   CType(Member(f, "Timer1"), Timer).Stop()
+                   Dim free As Long = Int(New Devices.ComputerInfo().AvailablePhysicalMemory / 1048576)
+                   For Each band In {Tuple.Create(0.025, "Status: memory is critically low", Color.Red),
+                                     Tuple.Create(0.075, "Status: memory is very low", Color.Red),
+                                     Tuple.Create(0.125, "Status: memory is low", Color.Red),
+                                     Tuple.Create(0.5, "Status: memory is OK", Color.Navy)}
+                       SetMember(f, "totalmem", CLng(free / band.Item1))
+                       CallMember(f, "Timer1_Large_Tick")
+                       Assert.Equal(band.Item2, f.Label29.Text)
+                       Assert.Equal(band.Item3, f.Label29.ForeColor)
+                   Next
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AutomaticFreeWaitsForTheCpuLimitAndIsReArmedByTimer4()
+        Ui.Run(Sub()
+                   Registry.SetValue(Ui.Key, "OptAval", 10000000, RegistryValueKind.DWord)
+                   Registry.SetValue(Ui.Key, "OptCpu", 1, RegistryValueKind.DWord)
+                   Registry.SetValue(Ui.Key, "OptCpuVal", 0, RegistryValueKind.DWord)
+                   Dim f As Form1 = Opened()
+                   CallMember(f, "Timer1_Large_Tick")
+                   Assert.Equal("0", Count(f))
+                   Assert.True(Member(f, "pauce1"))
+                   Registry.SetValue(Ui.Key, "OptCpuVal", 101, RegistryValueKind.DWord)
+                   CallMember(f, "Timer1_Large_Tick")
+                   Assert.Equal("1", Count(f))
+                   CallMember(f, "Timer1_Large_Tick")
+                   Assert.Equal("1", Count(f))
+                   CallMember(f, "Timer4_PauceBeetwen")
+                   CallMember(f, "Timer3_Min_Tick")
+                   Assert.Equal("2", Count(f))
+                   Assert.False(Member(f, "pauce1"))
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HowManyCountsOneMBWhenFreeMemoryFell()
+        Ui.Run(Sub()
+                   Dim f As Form1 = Opened()
+                   CallMember(f, "HowMany", CObj(10000000L))
+                   Assert.Equal("Memory freed (MB): 1", f.Label14.Text)
+                   Assert.Equal("Optimizations run: 1", f.Label25.Text)
+                   CallMember(f, "HowMany", CObj(0L))
+                   Assert.True(CLng(f.Label14.Text.Split(" "c).Last()) > 1)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BrokenLanguageFileShowsTheErrorBox()
+        Dim broken As String = Path.Combine(Windows.Forms.Application.StartupPath, "Languages", "Broken.xml")
+        File.WriteAllText(broken, "<MzUltimateTools><MzRamBooster><Total>T</Total></MzRamBooster></MzUltimateTools>")
+        Try
+            Ui.Run(Sub()
+                       Registry.SetValue(Ui.Key, "Language", "Broken")
+                       Dim f As Form1 = Nothing
+                       Assert.Equal({"Gartalin Ram Booster Critical Error"}, Ui.Answering(Sub() f = Opened()))
+                       f.Close()
+                   End Sub)
+        Finally
+            File.Delete(broken)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ChartRefusesValuesOutOfRangeAndKeepsTheNewestWhenFull()
+        Dim chart As New TrackingControl With {.Capacity = 10, .KeepFromClearing = 4}
+        Assert.Throws(Of ArgumentException)(Sub() chart.AddValue(101))
+        Assert.Throws(Of ArgumentException)(Sub() chart.AddValue(-1))
+        For v As Integer = 0 To 10
+            chart.AddValue(v)
+        Next
+        Assert.Equal(6.0F, chart(0))
+        Assert.Equal(10.0F, chart(4))
+        Assert.Throws(Of ArgumentOutOfRangeException)(Function() chart(5))
+    End Sub
 End Class
