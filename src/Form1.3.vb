@@ -248,8 +248,8 @@ Partial Public Class Form1
             ' DeleteValue is called with throwOnMissingValue False, so unchecking the box when no
             ' Run entry exists is not an error.
             Dim regKey As Microsoft.Win32.RegistryKey
-            regKey = My.Computer.Registry.CurrentUser.OpenSubKey( _
-            "Software\Microsoft\Windows\CurrentVersion\Run", True)
+            regKey = My.Computer.Registry.CurrentUser.CreateSubKey( _
+            "Software\Microsoft\Windows\CurrentVersion\Run")
             Using regKey
                 regKey.DeleteValue("MzRamBooster", False)
             End Using

@@ -22,7 +22,7 @@ Partial Public Class Main
         End If
         ' The startup option counts as on whenever a value with this name exists under Run,
         ' whatever path it holds.
-        For Each ValName As String In My.Computer.Registry.CurrentUser.OpenSubKey(
+        For Each ValName As String In My.Computer.Registry.CurrentUser.CreateSubKey(
             "Software\Microsoft\Windows\CurrentVersion\Run").GetValueNames()
             If ValName = "MzRAMBooster" Then 'OnStartUp Option
                 KryptonCheckBox8.Checked = True
@@ -111,7 +111,7 @@ Partial Public Class Main
             ' program needs the option saved again.
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "MzRAMBooster", Application.StartupPath & "\MzRAMBooster.exe")
         Else
-            Using key As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+            Using key As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
                 ' False means a missing value is not an error.
                 key.DeleteValue("MzRAMBooster", False)
             End Using
@@ -138,10 +138,11 @@ Partial Public Class Main
         End If
         MzRam.Optimize_Cpu = KryptonNumericUpDown8.Value
         MzRam.Optimization_Pause = KryptonNumericUpDown6.Value
-        ' Reads back the flag written above instead of the check box, and only ever sets Beep to
-        ' True here.
+        ' Reads back the flag written above instead of the check box.
         If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Beep", "0") = "1" Then
             MzRam.Beep = True
+        Else
+            MzRam.Beep = False
         End If
         KryptonMessageBox.Show(Dlgs(2), "Gartalin RAM Booster", MessageBoxButtons.OK, MessageBoxIcon.Asterisk) 'Settings Saved
     End Sub

@@ -155,6 +155,10 @@ Public Class Form1Tests
                    Assert.Equal(120D, f.NumericUpDown1.Value)
                    f.CheckBox4.Checked = False
                    Assert.False(f.NumericUpDown2.Enabled)
+                   f.CheckBox2.Checked = False
+                   Ui.Answering(Sub() f.Button8.PerformClick())
+                   Assert.Null(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "MzRamBooster", Nothing))
+                   f.CheckBox2.Checked = True
                    Ui.Answering(Sub() f.Button8.PerformClick())
                    Assert.Equal(7200000, Registry.GetValue(Ui.Key, "UpdEve", 0))
                    Assert.Equal(0, Registry.GetValue(Ui.Key, "OptCpu", 1))

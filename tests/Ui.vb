@@ -30,6 +30,8 @@ Public Module Ui
         Work.Add(Sub()
                      Try
                          Registry.CurrentUser.DeleteSubKeyTree("Software\Gartalin Ultimate Tools", False)
+                         ' A new profile under Mono has no Run key, unlike one on Windows.
+                         Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Run", False)
                          Registry.SetValue(Key, "OptUp", 2, RegistryValueKind.DWord)
                          Registry.SetValue(Key, "OptManRec", 2, RegistryValueKind.DWord)
                          Registry.SetValue(Key, "Pass", 1, RegistryValueKind.DWord)

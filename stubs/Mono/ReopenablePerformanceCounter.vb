@@ -1,7 +1,8 @@
-' Stand-in for one member that fails under Mono: a closed System.Diagnostics.PerformanceCounter
+' Stand-in for two members that fail under Mono: a closed System.Diagnostics.PerformanceCounter
 ' throws on every later NextValue there, while on the .NET Framework it opens again on the next
-' reading, which Form1 relies on after it closes its counter (going to the tray, the CPU check).
-' It holds a PerformanceCounter and passes on the members that Form1 calls.
+' reading, which Form1 relies on after it closes its counter (going to the tray, the CPU check);
+' and two readings close together can give a % Processor Time far below zero, which the .NET
+' Framework keeps within 0 to 100. It holds a PerformanceCounter and passes on what Form1 calls.
 Public Class ReopenablePerformanceCounter
     Private ReadOnly Counter As New PerformanceCounter
 
@@ -24,7 +25,7 @@ Public Class ReopenablePerformanceCounter
     End Property
 
     Public Function NextValue() As Single
-        Return Counter.NextValue()
+        Return Math.Min(100.0F, Math.Max(0.0F, Counter.NextValue()))
     End Function
 
     Public Sub Close()
