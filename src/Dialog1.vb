@@ -54,8 +54,9 @@ Public Class Dialog1
         Dim langfile As String
 
         Try
-            ' Falls back to "English" when no language has been saved.
-            langvalue = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English")
+            ' Falls back to "English" when no language has been saved, also when the key has never
+            ' been created and GetValue gives Nothing.
+            langvalue = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English"), "English")
             langfile = Application.StartupPath & "\Languages\" & langvalue & ".xml"
             Dim xml_doc As New System.Xml.XmlDocument
             xml_doc.XmlResolver = Nothing

@@ -24,7 +24,6 @@ Partial Public Class Form1
                 ' takes effect without a restart.
                 Dim intValueToGet As Integer = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "OptCpuVal", "20")
                 cputime = Int(perfcounter.NextValue())
-                perfcounter.Close()
                 ' With the CPU option on, the optimization is skipped while CPU load is at or
                 ' above the threshold, and pauce1 stays True so a later tick can retry.
                 If cputime < intValueToGet Then
@@ -95,23 +94,23 @@ Partial Public Class Form1
 
         Dim langua As String
         Try
-            langua = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English")
+            langua = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English"), "English")
             Translation(langua)
         Catch ex As Exception
             Translation("English")
         End Try
 
-        If freemem < 0.15 * totalmem Then
+        If freemem < 0.05 * totalmem Then
             Label29.ForeColor = Color.Red
-            Label29.Text = Status(1)
+            Label29.Text = Status(3)
 
         ElseIf freemem < 0.1 * totalmem Then
             Label29.ForeColor = Color.Red
             Label29.Text = Status(2)
 
-        ElseIf freemem < 0.05 * totalmem Then
+        ElseIf freemem < 0.15 * totalmem Then
             Label29.ForeColor = Color.Red
-            Label29.Text = Status(3)
+            Label29.Text = Status(1)
         Else
             ' At 15% or more free, the status shows Status(4) in navy.
             Label29.ForeColor = Color.Navy

@@ -31,14 +31,15 @@ Partial Public Class Form1
     Private Sub NumIcon()
         Dim bm As New Bitmap(16, 16)
         Dim g As Graphics = Graphics.FromImage(bm)
-        ' Below 1000 MB the number fits the 16x16 icon as is. Otherwise only the first two digits
-        ' are drawn with a comma, so 2345 shows as "2,3".
+        Dim iconFont As New Font(fontN, megethos, FontStyle.Regular)
+        ' Below 1000 MB the number fits the 16x16 icon as is. Otherwise it is drawn in GB with one
+        ' decimal after a comma, so 2345 shows as "2,3" and 12345 as "12,3".
         If freemem < 1000 Then
-            g.DrawString(freemem, New Font(fontN, megethos, FontStyle.Regular), vourtsa, _
+            g.DrawString(freemem, iconFont, vourtsa, _
            -2, 0)
         Else
             Dim freememS As String = freemem.ToString
-            g.DrawString(freememS.Substring(0, 1) + "," + freememS.Substring(1, 1), New Font(fontN, megethos, FontStyle.Regular), vourtsa, _
+            g.DrawString(freememS.Substring(0, freememS.Length - 3) + "," + freememS.Substring(freememS.Length - 3, 1), iconFont, vourtsa, _
            -2, 0)
         End If
         ' GetHicon creates an unmanaged icon handle that Icon.FromHandle does not take ownership
@@ -48,6 +49,7 @@ Partial Public Class Form1
         NotifyIcon1.Icon = SmallIcon
 
         g.Dispose()
+        iconFont.Dispose()
         DestroyIcon(hIcon)
         hIcon = Nothing
 
@@ -85,7 +87,7 @@ Partial Public Class Form1
         Try
             ' The language file is read inside its own Try with an empty Catch. A missing or
             ' broken file leaves the messages as Nothing, but the registry writes below still run.
-            Dim lang As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English")
+            Dim lang As String = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English"), "English")
             Dim fnm As String = Application.StartupPath + "\Languages\" + lang + ".xml"
 
             xmlDoc.Load(fnm)
@@ -142,7 +144,7 @@ Partial Public Class Form1
     Private Sub Button7_Click() Handles Button7.Click
         Dim globrest(5) As String
         Try
-            Dim lang As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English")
+            Dim lang As String = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English"), "English")
             Dim fnm As String = Application.StartupPath + "\Languages\" + lang + ".xml"
 
             xmlDoc.Load(fnm)
@@ -228,7 +230,7 @@ Partial Public Class Form1
         Dim alkeok As String
 
         Try
-            Dim lang As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English")
+            Dim lang As String = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English"), "English")
             Dim fnm As String = Application.StartupPath + "\Languages\" + lang + ".xml"
 
             xmlDoc.Load(fnm)
@@ -400,7 +402,7 @@ Partial Public Class Form1
         Dim alkener As String
 
         Try
-            Dim lang As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English")
+            Dim lang As String = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Language", "English"), "English")
             Dim fnm As String = Application.StartupPath + "\Languages\" + lang + ".xml"
 
             xmlDoc.Load(fnm)

@@ -18,9 +18,9 @@ Partial Public Class Form1
             Else
                 Dim displayText As String
                 Dim memText As String = Int(freemem).ToString
-                ' From 1000 up, only the first two digits are shown, split by a comma. For
-                ' example, 2345 becomes "2,3".
-                displayText = memText.Substring(0, 1) & "," & memText.Substring(1, 1)
+                ' From 1000 up, the figure is shown in GB with one decimal after a comma. For
+                ' example, 2345 becomes "2,3" and 12345 becomes "12,3".
+                displayText = memText.Substring(0, memText.Length - 3) & "," & memText.Substring(memText.Length - 3, 1)
                 Panel6.CreateGraphics.DrawString(displayText, New Font(fontN, megethos, FontStyle.Regular), vourtsa, 5, 5)
             End If
         Catch

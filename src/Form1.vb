@@ -126,10 +126,8 @@ Partial Public Class Form1
             If freemem < trykeep Then
                 If ramcpu = True Then
                     ' Falls back to "20" when the OptCpuVal value is absent. The result is then
-                    ' converted to Integer.
+                    ' converted to Integer. cputime is the reading taken at the top of this tick.
                     Dim CPUval As Integer = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "OptCpuVal", "20")
-                    cputime = Int(perfcounter.NextValue())
-                    perfcounter.Close()
                     ' If CPU load is at or above the limit, pauce1 stays set and the check repeats
                     ' on the next tick.
                     If cputime < CPUval Then

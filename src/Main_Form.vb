@@ -206,7 +206,7 @@ Partial Public Class Main
 
     Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
         ' Wait is True, so the window stays blocked until the updater exits.
-        Shell(Application.StartupPath & "\MzUltimateToolsUpdater.exe -" & Application.ProductName & " -" & Application.ProductVersion & " -" & MzRam._Languuage_, AppWinStyle.Hide, True)
+        Shell("""" & Application.StartupPath & "\MzUltimateToolsUpdater.exe"" -" & Application.ProductName & " -" & Application.ProductVersion & " -" & MzRam._Languuage_, AppWinStyle.Hide, True)
     End Sub
 
     Private Sub Main_Load()
@@ -240,7 +240,7 @@ Partial Public Class Main
             ' not wait for the updater.
             If Checked_Upd = True Then
             ElseIf My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "CheckForUpdates", "0") = "1" Then
-                Shell(Application.StartupPath & "\MzUltimateToolsUpdater.exe -" & Application.ProductName & " -" & Application.ProductVersion & " -" & MzRam._Languuage_ & "?", AppWinStyle.Hide, False)
+                Shell("""" & Application.StartupPath & "\MzUltimateToolsUpdater.exe"" -" & Application.ProductName & " -" & Application.ProductVersion & " -" & MzRam._Languuage_ & "?", AppWinStyle.Hide, False)
                 Checked_Upd = True
             End If
         Catch

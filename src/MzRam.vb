@@ -88,6 +88,7 @@ Public Class MzRam
             Exit For
           End If
         Next
+        If My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024 < 5 Then Exit For
       Next
 
       ' The filler is dropped and collected so the memory it pushed out of other processes is
@@ -248,10 +249,10 @@ Public Class MzRam
 
         If FreeRAM >= 1000 Then
             Dim words As String
-            ' Keeps only the first two digits and puts a comma after the first, so 3456 MB is
-            ' drawn as "3,4" and fits the 16x16 icon.
-            words = FreeRAM.ToString().Remove(2)
-            words = words.Insert(1, ",")
+            ' Drops the last two digits and puts a comma before the last one left, so 3456 MB is
+            ' drawn as "3,4" (GB) and 12345 MB as "12,3".
+            words = FreeRAM.ToString().Remove(FreeRAM.ToString().Length - 2)
+            words = words.Insert(words.Length - 1, ",")
             g.DrawString(words, fontToUse, brushToUse, -2, 1)
 
         Else

@@ -80,6 +80,8 @@ Public Class TrackingControl : Inherits Control
                 L.RemoveRange(0, L.Count - Value)
                 L.Capacity = Value
             End If
+            ' KeepFromClearing stays below Capacity, so a full list always frees a slot.
+            If _KeepFromClearing >= Value Then _KeepFromClearing = Value - 1
         End Set
     End Property
 

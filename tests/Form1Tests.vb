@@ -40,6 +40,10 @@ Public Class Form1Tests
         Ui.Pump(100)
     End Sub
 
+    Friend Shared Function Pixels(ByVal b As Bitmap) As IEnumerable(Of Integer)
+        Return Enumerable.Range(0, b.Width * b.Height).Select(Function(i) b.GetPixel(i Mod b.Width, i \ b.Width).ToArgb()).ToList()
+    End Function
+
     Private Shared Function Count(ByVal f As Form1) As String
         Return f.Label25.Text.Split(" "c).Last()
     End Function
@@ -131,6 +135,13 @@ Public Class Form1Tests
                    CallMember(f, "Timer3_Min_Tick")
                    Assert.NotSame(f.Icon, tray.Icon)
                    Assert.StartsWith("Free memory: ", tray.Text)
+                   ' 12,345 MB free is drawn as 12,3 (GB).
+                   SetMember(f, "freemem", 12345L)
+                   CallMember(f, "NumIcon")
+                   Using expected As New Bitmap(16, 16), g As Graphics = Graphics.FromImage(expected)
+                       g.DrawString("12,3", New Font(CStr(Member(f, "fontN")), CSng(Member(f, "megethos"))), Member(f, "vourtsa"), -2, 0)
+                       Assert.Equal(Pixels(Icon.FromHandle(expected.GetHicon()).ToBitmap()), Pixels(tray.Icon.ToBitmap()))
+                   End Using
                    CallMember(f, "NotifyIcon1_MouseDoubleClick")
                    Assert.True(f.Visible)
                    Assert.False(tray.Visible)
@@ -227,6 +238,19 @@ Public Class Form1Tests
                    Assert.Equal("Tahoma", Member(f, "fontN"))
                    Assert.Same(Brushes.Red, Member(f, "vourtsa"))
                    Assert.Equal(10.0F, Member(f, "megethos"))
+                   ' 12,345 MB free is previewed as 12,3 (GB), unlike 1,234 MB (1,2).
+                   Tab(f, f.TabPage6)
+                   Dim shots As New List(Of IEnumerable(Of Integer))
+                   For Each mb As Long In {12345L, 1234L}
+                       SetMember(f, "freemem", mb)
+                       CallMember(f, "DrawPreview")
+                       Dim panel As Panel = Member(f, "Panel6")
+                       Using shot As New Bitmap(panel.Width, panel.Height), g As Graphics = Graphics.FromImage(shot)
+                           g.CopyFromScreen(panel.PointToScreen(Point.Empty), Point.Empty, shot.Size)
+                           shots.Add(Pixels(shot))
+                       End Using
+                   Next
+                   Assert.NotEqual(shots(0), shots(1))
                    f.Close()
                    f = Opened()
                    Assert.Equal(2, f.ComboBox1.SelectedIndex)
@@ -318,9 +342,13 @@ Public Class Form1Tests
                    CallMember(f, "Timer1_Large_Tick")
                    Assert.Equal("0", Count(f))
                    Assert.True(Member(f, "pauce1"))
-                   Registry.SetValue(Ui.Key, "OptCpuVal", 101, RegistryValueKind.DWord)
+                   ' An idle second is read below a limit of 50 %.
+                   CType(Member(f, "Timer1"), Timer).Stop()
+                   Registry.SetValue(Ui.Key, "OptCpuVal", 50, RegistryValueKind.DWord)
+                   Ui.Pump(1000)
                    CallMember(f, "Timer1_Large_Tick")
                    Assert.Equal("1", Count(f))
+                   Registry.SetValue(Ui.Key, "OptCpuVal", 101, RegistryValueKind.DWord)
                    CallMember(f, "Timer1_Large_Tick")
                    Assert.Equal("1", Count(f))
                    CallMember(f, "Timer4_PauceBeetwen")
@@ -371,5 +399,10 @@ Public Class Form1Tests
         Assert.Equal(6.0F, chart(0))
         Assert.Equal(10.0F, chart(4))
         Assert.Throws(Of ArgumentOutOfRangeException)(Function() chart(5))
+        ' A capacity below KeepFromClearing still leaves room for the next reading.
+        chart.Capacity = 3
+        chart.AddValue(11)
+        chart.AddValue(12)
+        Assert.Equal({10.0F, 11.0F, 12.0F}, {chart(0), chart(1), chart(2)})
     End Sub
 End Class

@@ -427,6 +427,15 @@ Public Class MainTests
             Main.KryptonRadioButton5.PerformClick()
             Saved(0, "Icon")
             Assert.False(MzRam.MzIcon)
+            ' 12,345 MB free is drawn as 12,3 (GB).
+            Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+            GetType(MzRAMBooster.MzRam).GetField("FreeRAM", flags).SetValue(MzRam, 12345)
+            Member(MzRam, "Timer1_Tick")
+            Using expected As New Bitmap(16, 16), g As Graphics = Graphics.FromImage(expected)
+                g.Clear(Color.Transparent)
+                g.DrawString("12,3", New Font("Microsoft Sans Serif", 9, FontStyle.Regular, GraphicsUnit.Pixel), New SolidBrush(Color.Red), -2, 1)
+                Assert.Equal(Form1Tests.Pixels(expected), Form1Tests.Pixels(GetType(MzRAMBooster.MzRam).GetField("bitmapText", flags).GetValue(MzRam)))
+            End Using
             PickColour(Main.KryptonColorButton1, Color.Blue)
             Assert.Equal(Color.Blue, MzRam.Icon_Color)
             Saved("Blue", "Icon_Color")

@@ -1,6 +1,6 @@
 ' Stand-in for two members that fail under Mono: a closed System.Diagnostics.PerformanceCounter
 ' throws on every later NextValue there, while on the .NET Framework it opens again on the next
-' reading, which Form1 relies on after it closes its counter (going to the tray, the CPU check);
+' reading, which Form1 relies on after it closes its counter (going to the tray);
 ' and two readings close together can give a % Processor Time far below zero, which the .NET
 ' Framework keeps within 0 to 100. It holds a PerformanceCounter and passes on what Form1 calls.
 Public Class ReopenablePerformanceCounter
