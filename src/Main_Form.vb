@@ -40,7 +40,7 @@ Partial Public Class Main
         Timer1.Interval = KryptonNumericUpDown1.Value * 1000
         MzRam.Update_Interval = Timer1.Interval
 
-        KryptonColorButton1.SelectedColor = Color.FromName(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Icon_Color", "Red")) 'Setting Chosen Icon Color
+        KryptonColorButton1.SelectedColor = New ColorConverter().ConvertFromInvariantString(System.Text.RegularExpressions.Regex.Replace(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Icon_Color", "Red"), "[ARGB]=", "")) 'Setting Chosen Icon Color
         MzRam.Icon_Color = KryptonColorButton1.SelectedColor
         MzRam.Change_Brush_Color()
         If MzRam.MzIcon = True Then 'Setting Chosen Icon

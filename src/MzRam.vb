@@ -173,7 +173,7 @@ Public Class MzRam
     Main.KryptonNumericUpDown1.Value = CInt(_str1)
     Timer1.Interval = Main.KryptonNumericUpDown1.Value * 1000
     Update_Interval = Timer1.Interval
-    Main.KryptonColorButton1.SelectedColor = Color.FromName(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Icon_Color", "Red"))
+    Main.KryptonColorButton1.SelectedColor = New ColorConverter().ConvertFromInvariantString(System.Text.RegularExpressions.Regex.Replace(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Icon_Color", "Red"), "[ARGB]=", ""))
     Icon_Color = Main.KryptonColorButton1.SelectedColor
     Me.Change_Brush_Color()
 

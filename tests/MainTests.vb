@@ -439,6 +439,11 @@ Public Class MainTests
             PickColour(Main.KryptonColorButton1, Color.Blue)
             Assert.Equal(Color.Blue, MzRam.Icon_Color)
             Saved("Blue", "Icon_Color")
+            ' A colour without a name is read back from its saved text.
+            PickColour(Main.KryptonColorButton1, Color.FromArgb(10, 20, 30))
+            Saved("A=255, R=10, G=20, B=30", "Icon_Color")
+            Main.Load_Options_Values()
+            Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), MzRam.Icon_Color.ToArgb())
         End Sub)
     End Sub
 
