@@ -23,7 +23,7 @@ Public Class Dialog1
                     Dim listitem As ListViewItem
                     ' The file name without ".xml" is the language key: it is matched against the
                     ' saved setting below and is what gets stored and passed to Form1.Translation.
-                    listitem = ListView1.Items.Add(fileInformation.Name.Replace(".xml", ""))
+                    listitem = ListView1.Items.Add(Path.GetFileNameWithoutExtension(fileInformation.Name))
                     Dim xml_doc As New System.Xml.XmlDocument
                     ' Stops the parser from fetching external DTDs or entities named in a language
                     ' file.

@@ -389,6 +389,7 @@ Partial Public Class Form1
             Catch
 
             End Try
+            p.Dispose()
         Next
 
         Dim files As New List(Of String)
@@ -521,6 +522,7 @@ Partial Public Class Form1
             Catch
 
             End Try
+            p.Dispose()
         Next
 
         HowMany(oldmem)

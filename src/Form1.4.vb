@@ -12,8 +12,10 @@ Partial Public Class Form1
         ' drawn. Text drawn through CreateGraphics is lost on the next repaint.
         Panel6.Refresh()
         Try
+            Dim g As Graphics = Panel6.CreateGraphics
+            Dim previewFont As New Font(fontN, megethos, FontStyle.Regular)
             If freemem < 1000 Then
-                Panel6.CreateGraphics.DrawString(Int(freemem), New Font(fontN, megethos, FontStyle.Regular), vourtsa, 5, 5)
+                g.DrawString(Int(freemem), previewFont, vourtsa, 5, 5)
 
             Else
                 Dim displayText As String
@@ -21,8 +23,10 @@ Partial Public Class Form1
                 ' From 1000 up, the figure is shown in GB with one decimal after a comma. For
                 ' example, 2345 becomes "2,3" and 12345 becomes "12,3".
                 displayText = memText.Substring(0, memText.Length - 3) & "," & memText.Substring(memText.Length - 3, 1)
-                Panel6.CreateGraphics.DrawString(displayText, New Font(fontN, megethos, FontStyle.Regular), vourtsa, 5, 5)
+                g.DrawString(displayText, previewFont, vourtsa, 5, 5)
             End If
+            g.Dispose()
+            previewFont.Dispose()
         Catch
 
         End Try

@@ -70,10 +70,12 @@ Partial Public Class Main
         ' the catch skips the rest of this block; the three blocks are separate so one failure
         ' leaves the other groups to load.
         Try
-            ' A missing AutoEndTasks value reads as "1" and checks the box; any other value leaves
-            ' the box as it was, because this method only ever sets it True.
+            ' A missing AutoEndTasks value reads as "1" and checks the box; any other value clears
+            ' it, so an unapplied tick does not outlive the panel.
             If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "AutoEndTasks", "1").ToString = "1" Then
                 KryptonCheckBox5.Checked = True
+            Else
+                KryptonCheckBox5.Checked = False
             End If
             ' The string is converted to Decimal on assignment; a value outside the control's
             ' Minimum/Maximum throws and skips the remaining timeout reads.
@@ -83,20 +85,28 @@ Partial Public Class Main
         Catch
         End Try
         Try
-            ' A missing value defaults to "0" and counts as off; like the others, these checks
-            ' only ever set a box, never clear it.
+            ' A missing value defaults to "0" and counts as off; like the others, each box is set
+            ' or cleared to match the registry.
             If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\FileSystem", "NtfsDisableLastAccessUpdate", "0").ToString = "1" Then
                 KryptonCheckBox1.Checked = True
+            Else
+                KryptonCheckBox1.Checked = False
             End If
             If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\FileSystem", "NtfsDisable8dot3NameCreation", "0").ToString = "1" Then
                 KryptonCheckBox2.Checked = True
+            Else
+                KryptonCheckBox2.Checked = False
             End If
 
             If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "DisablePagingExecutive", "0").ToString = "1" Then
                 KryptonCheckBox3.Checked = True
+            Else
+                KryptonCheckBox3.Checked = False
             End If
             If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer", "AlwaysUnloadDLL", "0").ToString = "1" Then
                 KryptonCheckBox4.Checked = True
+            Else
+                KryptonCheckBox4.Checked = False
             End If
         Catch
         End Try

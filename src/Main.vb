@@ -102,7 +102,7 @@ Partial Public Class Main
     ''' Each FreeLibrary call releases one reference on the module. The handle must come from a
     ''' matching load of that module, and it should be freed once per load.
     ''' </summary>
-    Private Declare Function FreeLibrary Lib "kernel32" (ByVal ModuleHandle As Integer) As Integer
+    Private Declare Function FreeLibrary Lib "kernel32" (ByVal ModuleHandle As IntPtr) As Integer
 
 #End Region
 

@@ -22,13 +22,15 @@ Partial Public Class Main
         End If
         ' The startup option counts as on whenever a value with this name exists under Run,
         ' whatever path it holds.
-        For Each ValName As String In My.Computer.Registry.CurrentUser.CreateSubKey(
-            "Software\Microsoft\Windows\CurrentVersion\Run").GetValueNames()
+        Dim RunKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey(
+            "Software\Microsoft\Windows\CurrentVersion\Run")
+        For Each ValName As String In RunKey.GetValueNames()
             If ValName = "MzRAMBooster" Then 'OnStartUp Option
                 KryptonCheckBox8.Checked = True
                 Exit For
             End If
         Next
+        RunKey.Close()
         Dim Interval As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "UpdateInt", "1") 'Setting Chosen Interval
         ' OrElse keeps an empty string from reaching the numeric comparison; an empty or
         ' non-positive interval becomes 1 second.
@@ -155,15 +157,19 @@ Partial Public Class Main
         ' Cleared on every opening so the language list is rebuilt without duplicates.
         LanToolStripMenuItem.DropDownItems.Clear()
         Try
-            ' One Try covers the whole scan, so a file that fails to load ends it and later files
-            ' are not listed.
+            ' A missing Languages folder ends the scan; a file that fails to load is skipped and
+            ' later files are still listed.
             For Each xmlFile As String In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\Languages", FileIO.SearchOption.SearchTopLevelOnly, "*.xml")
-                xmlDoc.Load(xmlFile)
+                Try
+                    xmlDoc.Load(xmlFile)
+                Catch
+                    Continue For
+                End Try
                 ' Only files with exactly one MzUltimateTools/MzRAMBooster node count; the menu
                 ' text is the file name without ".xml", and that text is the language name stored
                 ' and passed to Load_Translation.
                 If xmlDoc.SelectNodes("MzUltimateTools/MzRAMBooster").Count = 1 Then
-                    LanToolStripMenuItem.DropDownItems.Add(My.Computer.FileSystem.GetFileInfo(xmlFile).Name.Replace(".xml", ""))
+                    LanToolStripMenuItem.DropDownItems.Add(IO.Path.GetFileNameWithoutExtension(xmlFile))
                 End If
             Next
         Catch
@@ -258,8 +264,8 @@ Partial Public Class Main
     Public Sub Main_Closed()
         ' Errors are ignored so closing never throws.
         Try
-            FreeLibrary(CType(Diagnostics.Process.GetCurrentProcess.Handle, Integer))
-            MzRam.EmptyWorkingSet(CType(Diagnostics.Process.GetCurrentProcess.Handle, Integer))
+            FreeLibrary(Diagnostics.Process.GetCurrentProcess.Handle)
+            MzRam.EmptyWorkingSet(Diagnostics.Process.GetCurrentProcess.Handle)
             GC.Collect()
         Catch
         End Try

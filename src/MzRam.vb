@@ -32,7 +32,7 @@ Public Class MzRam
     Private bitmapText As New Bitmap(16, 16)
     Private g As Graphics = Graphics.FromImage(bitmapText)
     Private hIcon As IntPtr
-    Public Declare Function EmptyWorkingSet Lib "psapi.dll" (ByVal hProcess As Integer) As Integer
+    Public Declare Function EmptyWorkingSet Lib "psapi.dll" (ByVal hProcess As IntPtr) As Integer
     Private perfcounter As New PerformanceCounter
     Private update_cpu_with_pc As Boolean
     Public MzIcon As Boolean
@@ -118,6 +118,7 @@ Public Class MzRam
         EmptyWorkingSet(myProcess.Handle)
       Catch
       End Try
+      myProcess.Dispose()
     Next
     If Beep Then
       My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -134,12 +135,16 @@ Public Class MzRam
     Timer2.Stop()
     NotifyIcon1.Icon = My.Resources.alert
     Me.UseWaitCursor = True
-    ' Blocks the UI thread until the helper exits.
-    Process.Start(Application.StartupPath & "\MzCPUBoost.exe", "-now").WaitForExit()
-    Me.UseWaitCursor = False
-    NotifyIcon1.Icon = Main.Icon
-    Timer1.Start()
-    Timer2.Start()
+    ' Blocks the UI thread until the helper exits. Finally restarts the timers and resets the
+    ' icon also when the helper cannot be started.
+    Try
+      Process.Start(Application.StartupPath & "\MzCPUBoost.exe", "-now").WaitForExit()
+    Finally
+      Me.UseWaitCursor = False
+      NotifyIcon1.Icon = Main.Icon
+      Timer1.Start()
+      Timer2.Start()
+    End Try
   End Sub
 
 #End Region
@@ -158,7 +163,9 @@ Public Class MzRam
     Dim ok As RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzRAMBooster")
 
     If ok Is Nothing Then
-      My.Computer.Registry.CurrentUser.CreateSubKey("Software\Gartalin Ultimate Tools\MzRAMBooster")
+      My.Computer.Registry.CurrentUser.CreateSubKey("Software\Gartalin Ultimate Tools\MzRAMBooster").Close()
+    Else
+      ok.Close()
     End If
 
     ok = Nothing
@@ -215,6 +222,7 @@ Public Class MzRam
   End Sub
 
   Public Sub Change_Brush_Color()
+    brushToUse.Dispose()
     brushToUse = New SolidBrush(Icon_Color)
   End Sub
 

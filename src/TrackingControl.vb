@@ -3,8 +3,8 @@ Imports System.ComponentModel
 
 Public Class TrackingControl : Inherits Control
 
-    Private Const DefaultCapacity As Integer = 2000
-    Private Const DefaultKeepFromClearing As Integer = 2000
+    Private Const DefaultCapacity As Integer = 100
+    Private Const DefaultKeepFromClearing As Integer = 0
 
 #Region "Style Properties"
     Private _Maximum As Single = 100 ' Max
@@ -136,9 +136,12 @@ Public Class TrackingControl : Inherits Control
             Return _CellSize
         End Get
         Set(ByVal Value As Integer)
+            If Value <= 0 Then Throw New ArgumentOutOfRangeException
+
             _CellSize = Value
 
-            If Pad Mod _CellSize = 0 Then Pad = 0
+            ' Keeps the grid's offset below one cell, also when the cell gets smaller.
+            Pad = Pad Mod _CellSize
 
             Invalidate()
         End Set
