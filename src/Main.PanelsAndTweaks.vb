@@ -7,7 +7,7 @@ Partial Public Class Main
     Private WithEvents Timer1 As System.Windows.Forms.Timer
 
     'TASK MANAGER//START
-    Private Sub KryptonCheckButton1_SysInfo()
+    Private Sub KryptonCheckButton1_SysInfo() Handles KryptonCheckButton1.Click
         ' Each of the four panel methods shows one panel and checks its button while clearing the
         ' other three, so a new panel must be hidden and its button cleared in all four.
         SysInfo.Visible = True
@@ -22,7 +22,7 @@ Partial Public Class Main
     'TASK MANAGER//END
     '--------------------------------------
     'SPEEDUP//START
-    Private Sub KryptonCheckButton3_SpeedUp()
+    Private Sub KryptonCheckButton3_SpeedUp() Handles KryptonCheckButton3.Click
         ' Re-reads the registry before the panel is shown, so the controls reflect the current
         ' values each time the panel opens.
         Check_Tweaks()
@@ -38,7 +38,7 @@ Partial Public Class Main
     'SPEEDUP//END
     '--------------------------------------
     'OPTIONS//START
-    Sub KryptonCheckButton2_Options()
+    Sub KryptonCheckButton2_Options() Handles KryptonCheckButton2.Click
         SysInfo.Visible = False
         Optns.Visible = True
         SpeedUp.Visible = False
@@ -51,7 +51,7 @@ Partial Public Class Main
     'OPTIONS//END
     '--------------------------------------
     'TRAY OPTIONS//START
-    Private Sub Show_Tray_Options()
+    Private Sub Show_Tray_Options() Handles KryptonCheckButton4.Click
         SysInfo.Visible = False
         Optns.Visible = False
         SpeedUp.Visible = False
@@ -132,7 +132,7 @@ Partial Public Class Main
     '--------------------------------------
     '--------------------------------------
     'APPLY TWEAKS//START
-    Private Sub Apply_Tweaks()
+    Private Sub Apply_Tweaks() Handles KryptonButton2.Click
 
         'DWORD VALUES//START
 
@@ -210,7 +210,7 @@ Partial Public Class Main
     'APPLY TWEAKS//END
     '--------------------------------------
     'RECOMMENDED CLICK//START
-    Private Sub Tweaks_Recommended()
+    Private Sub Tweaks_Recommended() Handles KryptonButton1.Click
         ' This only sets the controls; nothing reaches the registry until Apply_Tweaks runs.
         KryptonCheckBox1.Checked = True
         KryptonCheckBox2.Checked = True

@@ -81,7 +81,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub Options_Recommeded()
+    Private Sub Options_Recommeded() Handles KryptonButton6.Click
         ' Recommended threshold is 8.8% of physical memory in MB, e.g. 8192 MB * 0.088 = 720.896,
         ' truncated to 720.
         KryptonNumericUpDown5.Value = Int((CDbl(My.Computer.Info.TotalPhysicalMemory.ToString) / 1048576.0) * 0.088) 'Setting Recommended Values For Options
@@ -100,7 +100,7 @@ Partial Public Class Main
         KryptonNumericUpDown10.Value = 2
     End Sub
 
-    Private Sub Apply_Options()    'Saving Happen Here
+    Private Sub Apply_Options() Handles KryptonButton5.Click    'Saving Happen Here
         ' Saved as DWORD so Load_Options_Values reads the same numbers back.
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "AutoWhenRAM", KryptonNumericUpDown5.Value, Microsoft.Win32.RegistryValueKind.DWord)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Pause", KryptonNumericUpDown6.Value, Microsoft.Win32.RegistryValueKind.DWord)
@@ -191,14 +191,14 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub Change_Theme(ByVal sender As ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub Change_Theme(ByVal sender As ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles GuageToolStripMenuItem.DropDownItemClicked
         ' The theme and language are stored under the parent key, not under the program's own
         ' settings subkey.
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzRAMBooster_Theme", e.ClickedItem.Text)
         Load_Theme()
     End Sub
 
-    Private Sub LanToolStripMenuItem_Click(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub LanToolStripMenuItem_Click(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles LanToolStripMenuItem.DropDownItemClicked
         MzRam._Languuage_ = e.ClickedItem.Text
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzRAMBooster_Language", e.ClickedItem.Text)
         Load_Translation(e.ClickedItem.Text)
@@ -215,7 +215,7 @@ Partial Public Class Main
         Shell("""" & Application.StartupPath & "\MzUltimateToolsUpdater.exe"" -" & Application.ProductName & " -" & Application.ProductVersion & " -" & MzRam._Languuage_, AppWinStyle.Hide, True)
     End Sub
 
-    Private Sub Main_Load()
+    Private Sub Main_Load() Handles MyBase.Load
         ' Stays False until Main_Shown has loaded the options, so Update_Interval_Changed ignores
         ' the value set during loading and does not write it back.
         Load_Done = False
@@ -236,7 +236,7 @@ Partial Public Class Main
         Timer_Command()
     End Sub
 
-    Private Sub Main_Shown()
+    Private Sub Main_Shown() Handles Me.Shown
         KryptonCheckButton1_SysInfo()
         Load_Options_Values()
         Timer1.Start()
@@ -254,14 +254,14 @@ Partial Public Class Main
         Me.TopMost = False
     End Sub
 
-    Private Sub Main_Closing()
+    Private Sub Main_Closing() Handles Me.FormClosing
         Timer1.Stop()
         Thread.CurrentThread.IsBackground = True
         Thread.CurrentThread.Priority = ThreadPriority.Lowest
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
-    Public Sub Main_Closed()
+    Public Sub Main_Closed() Handles Me.FormClosed
         ' Errors are ignored so closing never throws.
         Try
             FreeLibrary(Diagnostics.Process.GetCurrentProcess.Handle)
@@ -271,7 +271,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub Update_Interval_Changed()
+    Private Sub Update_Interval_Changed() Handles KryptonNumericUpDown1.ValueChanged
         ' Only user edits are saved; changes made while loading are skipped.
         If Load_Done = True Then
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "UpdateInt", KryptonNumericUpDown1.Value, Microsoft.Win32.RegistryValueKind.DWord)
@@ -280,11 +280,11 @@ Partial Public Class Main
         End If
     End Sub
 
-    Public Sub Exit_Program()
+    Public Sub Exit_Program() Handles KryptonButton3.Click
         MzRam.Close()
     End Sub
 
-    Private Sub Timer_Command() 'Update Program
+    Private Sub Timer_Command() Handles Timer1.Tick 'Update Program
         Free_RAM = Int(My.Computer.Info.AvailablePhysicalMemory / (1024 * 1024))
         ' Used is derived from two truncated values and can differ by 1 MB from the exact figure.
         Used_RAM = Total_RAM - Free_RAM
@@ -313,7 +313,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub Optimize_Click() 'Run Optimization
+    Private Sub Optimize_Click() Handles ToolStripButton1.Click 'Run Optimization
         Me.Text = "Gartalin RAM Booster " & Dlgs(4)
         MzRam.Optimize_RAM()
         ' The timer restarts after the call returns, so the display refreshes once the operation
@@ -321,13 +321,13 @@ Partial Public Class Main
         Timer1.Start()
     End Sub
 
-    Private Sub Recover_Click() 'Run Recover
+    Private Sub Recover_Click() Handles ToolStripButton2.Click 'Run Recover
         Me.Text = "Gartalin RAM Booster " & Dlgs(4)
         MzRam.Recover_RAM()
         Timer1.Start()
     End Sub
 
-    Private Sub Cpu_Boost_Click() 'Run Cpu Boost
+    Private Sub Cpu_Boost_Click() Handles ToolStripButton3.Click 'Run Cpu Boost
         Me.Text = "Gartalin RAM Booster " & Dlgs(4)
         ' MzRam.Cpu_Boost runs on this thread, so the wait cursor covers exactly the time of the
         ' call.
