@@ -7,28 +7,24 @@ Imports Microsoft.Win32
 
 Public Class Dialog1
     Private Sub MeLoad() Handles Me.Load
-        Dim oldpath As String
         Dim fPath As String = Application.StartupPath & "\Languages"
 
         If My.Computer.FileSystem.DirectoryExists(fPath) = True Then
             For Each file As String In My.Computer.FileSystem.GetFiles(
                     fPath, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.xml")
 
-                oldpath = file
-
                 ' The item is added before the file is parsed, so a file that fails to load still
                 ' appears, just without a translator.
                 Try
-                    Dim fileInformation = My.Computer.FileSystem.GetFileInfo(file)
                     Dim listitem As ListViewItem
                     ' The file name without ".xml" is the language key: it is matched against the
                     ' saved setting below and is what gets stored and passed to Form1.Translation.
-                    listitem = ListView1.Items.Add(Path.GetFileNameWithoutExtension(fileInformation.Name))
+                    listitem = ListView1.Items.Add(Path.GetFileNameWithoutExtension(file))
                     Dim xml_doc As New System.Xml.XmlDocument
                     ' Stops the parser from fetching external DTDs or entities named in a language
                     ' file.
                     xml_doc.XmlResolver = Nothing
-                    xml_doc.Load(oldpath)
+                    xml_doc.Load(file)
 
                     For Each xn As System.Xml.XmlNode In xml_doc.SelectNodes("MzUltimateTools/Creator")
                         listitem.SubItems.Add(xn.Item("By").InnerText)
@@ -71,7 +67,7 @@ Public Class Dialog1
 
             For Each listitems As ListViewItem In ListView1.Items
                 ' Case-sensitive match, so only an exact file name preselects a row.
-                If langvalue = listitems.Text Then ListView1.Items(listitems.Index).Selected = True
+                If langvalue = listitems.Text Then listitems.Selected = True
             Next listitems
         Catch
         End Try

@@ -11,7 +11,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub HowMany(ByVal Prin As Object)
         ' Free physical memory in whole MB (1048576 = 1024 * 1024 bytes), truncated by Int.
-        Dim RAMTOT As Long = CLng(Int(My.Computer.Info.AvailablePhysicalMemory / 1048576))
+        Dim RAMTOT As Long = Int(My.Computer.Info.AvailablePhysicalMemory / 1048576)
 
         ' If free memory dropped since Prin was taken, 1 MB is counted instead of a negative
         ' amount, so the running total never decreases. For example, Prin 1500 and now 1800 adds
@@ -242,17 +242,14 @@ Partial Public Class Form1
         End Try
 
         If CheckBox2.Checked = True Then
-            Dim StartupPath1 As String = Application.StartupPath()
             My.Computer.Registry.SetValue( _
                 "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", _
-                "MzRamBooster", StartupPath1 & "\MzRamBooster.exe")
+                "MzRamBooster", Application.StartupPath & "\MzRamBooster.exe")
         Else
             ' DeleteValue is called with throwOnMissingValue False, so unchecking the box when no
             ' Run entry exists is not an error.
-            Dim regKey As Microsoft.Win32.RegistryKey
-            regKey = My.Computer.Registry.CurrentUser.CreateSubKey( _
+            Using regKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey( _
             "Software\Microsoft\Windows\CurrentVersion\Run")
-            Using regKey
                 regKey.DeleteValue("MzRamBooster", False)
             End Using
         End If
@@ -446,7 +443,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ToolStripButton4_CpuBoost() Handles ToolStripButton2.Click
+    Private Sub ToolStripButton2_CpuBoost() Handles ToolStripButton2.Click
         CpuBooster()
     End Sub
 
@@ -514,7 +511,7 @@ Partial Public Class Form1
         End Try
         ' The first NextValue of "% Processor Time" only sets the baseline and reads 0. Calling it
         ' here and discarding the result means the first timer reading is a real sample.
-        perfcounter.NextValue().ToString()
+        perfcounter.NextValue()
 
 
     End Sub
@@ -558,7 +555,7 @@ Partial Public Class Form1
         GroupBox11.Enabled = False
     End Sub
 
-    Private Sub LinkLabel1_Website() Handles Panel1.Click
+    Private Sub Panel1_Website() Handles Panel1.Click
         Process.Start("http://www.vendor.example")
     End Sub
 
@@ -567,31 +564,21 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Panel4_Help() Handles Panel4.Click
-        Dim StartupPath As String = Application.StartupPath()
-        Process.Start(StartupPath & "\Help.chm")
+        Process.Start(Application.StartupPath & "\Help.chm")
     End Sub
 
     Private Sub ComboBox1_Font() Handles ComboBox1.SelectedIndexChanged
 
         ' The index order must match the order of the ComboBox1 items. An index outside 0 to 3
-        ' leaves fontN unchanged. The preview font is only created and disposed; only the family
-        ' name is kept.
+        ' leaves fontN unchanged.
         If ComboBox1.SelectedIndex = 0 Then
-            Dim previewFont As Font = New Font("Arial", NumericUpDown12.Value, FontStyle.Regular)
             fontN = "Arial"
-            previewFont.Dispose()
         ElseIf ComboBox1.SelectedIndex = 1 Then
-            Dim previewFont As Font = New Font("Arial Narrow", NumericUpDown12.Value, FontStyle.Regular)
             fontN = "Arial Narrow"
-            previewFont.Dispose()
         ElseIf ComboBox1.SelectedIndex = 2 Then
-            Dim previewFont As Font = New Font("Tahoma", NumericUpDown12.Value, FontStyle.Regular)
             fontN = "Tahoma"
-            previewFont.Dispose()
         ElseIf ComboBox1.SelectedIndex = 3 Then
-            Dim previewFont As Font = New Font("Microsoft Sans Serif", NumericUpDown12.Value, FontStyle.Regular)
             fontN = "Microsoft Sans Serif"
-            previewFont.Dispose()
         End If
 
 
@@ -617,7 +604,7 @@ Partial Public Class Form1
         DrawPreview()
     End Sub
 
-    Private Sub NumericUpDown1_Size() Handles NumericUpDown12.ValueChanged
+    Private Sub NumericUpDown12_Size() Handles NumericUpDown12.ValueChanged
         ' The size is read from NumericUpDown12. ComboBox1_Font is then rerun so the preview
         ' redraws with the new size.
         megethos = NumericUpDown12.Value

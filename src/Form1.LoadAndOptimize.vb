@@ -87,7 +87,7 @@ Partial Public Class Form1
         Label11.Text = Rams(3) & "  " & Int(totalmem - freemem) & " MB (" & Int(((totalmem - freemem) * 100) / totalmem) & " %)"
         Label7.Text = Rams(5) & "   " & vitfree & " MB (" & Int((vitfree * 100) / vitmem) & " %)"
 
-        Me.Text = "Gartalin Ram Booster  [" & freemem & " MB " & Me.globs(1) & "]"
+        Me.Text = "Gartalin Ram Booster  [" & freemem & " MB " & globs(1) & "]"
 
         ProgressBar1.Value = (freemem * 100) / totalmem
         ProgressBar2.Value = (vitfree * 100) / vitmem
@@ -383,8 +383,7 @@ Partial Public Class Form1
         ' Processes whose handle cannot be opened throw on p.Handle and are skipped.
         For Each p As System.Diagnostics.Process In Process.GetProcesses
             Try
-                Dim proc As IntPtr = p.Handle
-                EmptyWorkingSet(proc)
+                EmptyWorkingSet(p.Handle)
 
             Catch
 
@@ -487,22 +486,18 @@ Partial Public Class Form1
     Private Sub CpuBooster()
         NotifyIcon1.Icon = My.Resources.alert
         Me.Text = globs(4)
-        Dim p As String = System.Environment.SystemDirectory
 
         ' Shell does not wait, so the display refresh below runs before the idle tasks finish.
-        Shell(p & "/Rundll32.exe advapi32.dll,ProcessIdleTasks", AppWinStyle.Hide, False)
+        Shell(System.Environment.SystemDirectory & "/Rundll32.exe advapi32.dll,ProcessIdleTasks", AppWinStyle.Hide, False)
         Call Timer1_Large_Tick()
-        p = Nothing
         NotifyIcon1.Icon = My.Resources.mzram
     End Sub
 
     Private Sub ReduceMemory()
 
-        Dim FreeGC As Process = System.Diagnostics.Process.GetCurrentProcess()
         ' Passing -1 for both sizes asks Windows to trim this process's working set as far as
         ' possible.
-        SetProcessWorkingSetSize(FreeGC.Handle, -1, -1)
-        FreeGC = Nothing
+        SetProcessWorkingSetSize(System.Diagnostics.Process.GetCurrentProcess().Handle, -1, -1)
     End Sub
 
     ''' <summary>
@@ -516,8 +511,7 @@ Partial Public Class Form1
         Me.Text = globs(4)
         For Each p As System.Diagnostics.Process In Process.GetProcesses
             Try
-                Dim proc As IntPtr = p.Handle
-                EmptyWorkingSet(proc)
+                EmptyWorkingSet(p.Handle)
 
             Catch
 

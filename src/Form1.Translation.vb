@@ -35,7 +35,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' This handles TabControl1.Click, so the preview is redrawn whenever the tab strip is clicked.
     ''' </summary>
-    Private Sub TabPage6_Click() Handles TabControl1.Click
+    Private Sub TabControl1_Click() Handles TabControl1.Click
         DrawPreview()
     End Sub
     ''' <summary>
@@ -87,7 +87,7 @@ Partial Public Class Form1
                 ToolStripButton2.Text = book("CpuB").InnerText
                 Button1.Text = book("Stray").InnerText
                 ToolStripStatusLabel1.Text = book("bottom").InnerText
-                ToolStripStatusLabel2.Text = "     " & book("Ver").InnerText & Application.ProductVersion.ToString().Remove(5)
+                ToolStripStatusLabel2.Text = "     " & book("Ver").InnerText & Application.ProductVersion.Remove(5)
                 Button3.Text = book("Lang").InnerText
                 GroupBox3.Text = book("OptP").InnerText
                 GroupBox4.Text = book("GenOpt").InnerText
@@ -203,11 +203,9 @@ Partial Public Class Form1
                 End Try
                 regValue = 0
             Next
-            GoTo ab
         Catch
             MsgBox("Error loading languga file. Maybe is corrupted." & vbCr & "Please, try running the installer again.", MsgBoxStyle.Critical, "Gartalin Ram Booster Critical Error")
         End Try
-ab:
     End Sub
 
     Private Sub Button3_Lang() Handles Button3.Click

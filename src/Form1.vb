@@ -88,8 +88,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Timer1_Large_Tick() Handles Timer1.Tick
 
-        cputime = Int(perfcounter.NextValue.ToString())
-        Label6.Text = CStr(cputime) & " %"
+        cputime = Int(perfcounter.NextValue())
+        Label6.Text = cputime & " %"
         ProgressBar3.Value = cputime
         ' Converts bytes to MB, since 1048576 = 2^20. For example, 4294967296 bytes gives 4096 MB.
         freemem = Int(My.Computer.Info.AvailablePhysicalMemory / 1048576)
@@ -102,7 +102,7 @@ Partial Public Class Form1
         Label7.Text = Rams(2) & "   " & vitfree & " MB (" & Int((((vitfree * 100)) / vitmem)) & " %)"
         ProgressBar2.Value = (((vitfree * 100)) / vitmem)
         Me.Text = "Gartalin Ram Booster  [" & freemem & " MB " & globs(1) & "]"
-        TrackingControl1.AddValue(CSng(freemem * 100 / totalmem))
+        TrackingControl1.AddValue(freemem * 100 / totalmem)
         ' Checks run from the lowest band up, so the first match wins. With 8000 MB total, the
         ' bands are below 400, 800 and 1200 MB; anything from 1200 MB up shows Status(4) in navy.
         If freemem < totalmem * (5 / 100) Then

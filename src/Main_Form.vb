@@ -84,7 +84,7 @@ Partial Public Class Main
     Private Sub Options_Recommeded() Handles KryptonButton6.Click
         ' Recommended threshold is 8.8% of physical memory in MB, e.g. 8192 MB * 0.088 = 720.896,
         ' truncated to 720.
-        KryptonNumericUpDown5.Value = Int((CDbl(My.Computer.Info.TotalPhysicalMemory.ToString) / 1048576.0) * 0.088) 'Setting Recommended Values For Options
+        KryptonNumericUpDown5.Value = Int((My.Computer.Info.TotalPhysicalMemory / 1048576.0) * 0.088) 'Setting Recommended Values For Options
         KryptonNumericUpDown6.Value = 30
         KryptonNumericUpDown7.Value = 120
         KryptonNumericUpDown8.Value = 30
@@ -96,7 +96,7 @@ Partial Public Class Main
         KryptonCheckBox12.Checked = True
         ' Recommended recover target is 56% of physical memory in MB, e.g. 8192 MB * 0.56 =
         ' 4587.52, truncated to 4587.
-        KryptonNumericUpDown9.Value = Int((CDbl(My.Computer.Info.TotalPhysicalMemory.ToString) / 1048576.0) * 0.56)
+        KryptonNumericUpDown9.Value = Int((My.Computer.Info.TotalPhysicalMemory / 1048576.0) * 0.56)
         KryptonNumericUpDown10.Value = 2
     End Sub
 
@@ -182,7 +182,7 @@ Partial Public Class Main
             ' Ticks the entry whose text equals the current language; nothing is ticked if its
             ' file was not listed.
             For Each Item As ToolStripMenuItem In LanToolStripMenuItem.DropDownItems
-                If Item.Text = MzRam._Languuage_ Then
+                If Item.Text = MzRam.Language Then
                     Item.Checked = True
                     Exit For
                 End If
@@ -199,7 +199,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub LanToolStripMenuItem_Click(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles LanToolStripMenuItem.DropDownItemClicked
-        MzRam._Languuage_ = e.ClickedItem.Text
+        MzRam.Language = e.ClickedItem.Text
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzRAMBooster_Language", e.ClickedItem.Text)
         Load_Translation(e.ClickedItem.Text)
         ' Totals are rebuilt because Total_Str changes with the language, e.g. 8,589,934,592 bytes
@@ -212,15 +212,15 @@ Partial Public Class Main
 
     Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
         ' Wait is True, so the window stays blocked until the updater exits.
-        Shell("""" & Application.StartupPath & "\MzUltimateToolsUpdater.exe"" -" & Application.ProductName & " -" & Application.ProductVersion & " -" & MzRam._Languuage_, AppWinStyle.Hide, True)
+        Shell("""" & Application.StartupPath & "\MzUltimateToolsUpdater.exe"" -" & Application.ProductName & " -" & Application.ProductVersion & " -" & MzRam.Language, AppWinStyle.Hide, True)
     End Sub
 
     Private Sub Main_Load() Handles MyBase.Load
         ' Stays False until Main_Shown has loaded the options, so Update_Interval_Changed ignores
         ' the value set during loading and does not write it back.
         Load_Done = False
-        MzRam._Languuage_ = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzRAMBooster_Language", "English")
-        Load_Translation(MzRam._Languuage_)
+        MzRam.Language = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzRAMBooster_Language", "English")
+        Load_Translation(MzRam.Language)
         Total_RAM = Int(My.Computer.Info.TotalPhysicalMemory / (1024 * 1024))
         Label1.Text = Total_Str & " " & Total_RAM & " MB"
         Total_Vitrual = Int(My.Computer.Info.TotalVirtualMemory / (1024 * 1024))
@@ -246,7 +246,7 @@ Partial Public Class Main
             ' not wait for the updater.
             If Checked_Upd = True Then
             ElseIf My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "CheckForUpdates", "0") = "1" Then
-                Shell("""" & Application.StartupPath & "\MzUltimateToolsUpdater.exe"" -" & Application.ProductName & " -" & Application.ProductVersion & " -" & MzRam._Languuage_ & "?", AppWinStyle.Hide, False)
+                Shell("""" & Application.StartupPath & "\MzUltimateToolsUpdater.exe"" -" & Application.ProductName & " -" & Application.ProductVersion & " -" & MzRam.Language & "?", AppWinStyle.Hide, False)
                 Checked_Upd = True
             End If
         Catch

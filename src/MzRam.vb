@@ -37,7 +37,7 @@ Public Class MzRam
     Private update_cpu_with_pc As Boolean
     Public MzIcon As Boolean
     Public Icon_Color As Color
-    Public _Languuage_ As String
+    Public Language As String
 
 #Region " Windows Form Designer generated code "
 
@@ -74,7 +74,7 @@ Public Class MzRam
     Timer1.Stop()
     Timer2.Stop()
     NotifyIcon1.Icon = My.Resources.alert
-    Dim _int As Integer = Int(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024)
+    Dim Free_Before As Integer = Int(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024)
     Try
       Dim strs As List(Of String) = New List(Of String)
 
@@ -100,7 +100,7 @@ Public Class MzRam
     End Try
     Optimized_Tries += 1
     ' The gain is the change in available MB, and it can be negative.
-    Optimized_so_FAR += Int(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024) - _int
+    Optimized_so_FAR += Int(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024) - Free_Before
     NotifyIcon1.Icon = Main.Icon
     Timer1.Start()
     Timer2.Start()
@@ -110,7 +110,7 @@ Public Class MzRam
     Timer1.Stop()
     Timer2.Stop()
     NotifyIcon1.Icon = My.Resources.alert
-    Dim _int As Integer = Int(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024)
+    Dim Free_Before As Integer = Int(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024)
     Dim myProcess As System.Diagnostics.Process
     For Each myProcess In System.Diagnostics.Process.GetProcesses
       Try
@@ -124,7 +124,7 @@ Public Class MzRam
       My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
     End If
     Optimized_Tries += 1
-    Optimized_so_FAR += Int(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024) - _int
+    Optimized_so_FAR += Int(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024) - Free_Before
     NotifyIcon1.Icon = Main.Icon
     Timer1.Start()
     Timer2.Start()
@@ -160,24 +160,24 @@ Public Class MzRam
       Exit Sub
     End If
 
-    Dim ok As RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzRAMBooster")
+    Dim Settings_Key As RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzRAMBooster")
 
-    If ok Is Nothing Then
+    If Settings_Key Is Nothing Then
       My.Computer.Registry.CurrentUser.CreateSubKey("Software\Gartalin Ultimate Tools\MzRAMBooster").Close()
     Else
-      ok.Close()
+      Settings_Key.Close()
     End If
 
-    ok = Nothing
+    Settings_Key = Nothing
 
-    Dim _str1 As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "UpdateInt", "1")
+    Dim Interval As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "UpdateInt", "1")
 
     ' An empty or non-positive interval falls back to 1 second.
-    If _str1 = "" OrElse _str1 <= 0 Then
-      _str1 = "1"
+    If Interval = "" OrElse Interval <= 0 Then
+      Interval = "1"
     End If
 
-    Main.KryptonNumericUpDown1.Value = CInt(_str1)
+    Main.KryptonNumericUpDown1.Value = CInt(Interval)
     Timer1.Interval = Main.KryptonNumericUpDown1.Value * 1000
     Update_Interval = Timer1.Interval
     Main.KryptonColorButton1.SelectedColor = New ColorConverter().ConvertFromInvariantString(System.Text.RegularExpressions.Regex.Replace(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "Icon_Color", "Red"), "[ARGB]=", ""))
@@ -201,8 +201,8 @@ Public Class MzRam
       Main.Show()
       Main.Activate()
     Else
-      _Languuage_ = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzRAMBooster_Language", "English")
-      Main.Load_Translation(_Languuage_)
+      Language = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzRAMBooster_Language", "English")
+      Main.Load_Translation(Language)
       Main.Main_Closed()
     End If
 
@@ -234,12 +234,12 @@ Public Class MzRam
     End Sub
 
     Private Sub NotifyIcon1_OnHover() Handles NotifyIcon1.MouseMove
-        Dim Percent As Integer = Int(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024)
-        Dim Percent2 As Integer = Int(My.Computer.Info.TotalPhysicalMemory / 1024 / 1024)
+        Dim Free_MB As Integer = Int(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024)
+        Dim Total_MB As Integer = Int(My.Computer.Info.TotalPhysicalMemory / 1024 / 1024)
         ' For example, 2048 MB free of 8192 gives "2048 MB (25%)".
-        NotifyIcon1.Text = Icon_Str & " " & Percent & " MB (" & Int(Percent * 100 / Percent2) & "%)"
-        Percent = Nothing
-        Percent2 = Nothing
+        NotifyIcon1.Text = Icon_Str & " " & Free_MB & " MB (" & Int(Free_MB * 100 / Total_MB) & "%)"
+        Free_MB = Nothing
+        Total_MB = Nothing
     End Sub
 
     Private Sub Timer1_Tick() Handles Timer1.Tick
@@ -316,7 +316,7 @@ Public Class MzRam
         Try
             ' The MzUt source is tried first. Only if it throws is the performance counter set up
             ' instead.
-            usage = MzUt.CpuUsage.CpuUsage.Create.Query.ToString ' returns an integer on the range [0, 100] for the percent usage of the cpu.
+            usage = MzUt.CpuUsage.CpuUsage.Create.Query ' returns an integer on the range [0, 100] for the percent usage of the cpu.
             update_cpu_with_pc = False
             Exit Sub
         Catch
@@ -329,7 +329,7 @@ Public Class MzRam
             perfcounter.InstanceName = "_Total"
             ' The first NextValue of a rate counter returns 0. Calling it here means later
             ' Get_CPU_Usage reads give real values.
-            usage = perfcounter.NextValue.ToString
+            usage = perfcounter.NextValue
             update_cpu_with_pc = True
         Catch
             update_cpu_with_pc = False
@@ -339,9 +339,9 @@ Public Class MzRam
     Public Function Get_CPU_Usage() As Integer
         Try
             If update_cpu_with_pc = False Then
-                Return MzUt.CpuUsage.CpuUsage.Create.Query.ToString
+                Return MzUt.CpuUsage.CpuUsage.Create.Query
             Else
-                Return perfcounter.NextValue.ToString
+                Return perfcounter.NextValue
             End If
         Catch
             ' Any failure counts as 0% CPU, so the CPU limit never blocks an optimize.

@@ -15,7 +15,7 @@ Public Class TrackingControl : Inherits Control
     Private GraphPen As Pen
 #End Region
 
-    Private L As New List(Of Single)(DefaultCapacity)
+    Private Values As New List(Of Single)(DefaultCapacity)
 
 #Region "Constructors"
     Public Sub New()
@@ -23,7 +23,7 @@ Public Class TrackingControl : Inherits Control
 
         BackColor = Color.Black
 
-        Me.Capacity = 100
+        Me.Capacity = DefaultCapacity
         GridPen = New Pen(Color.FromArgb(0, 128, 64), 1)
         GraphPen = New Pen(Color.Lime, 1)
     End Sub
@@ -31,10 +31,10 @@ Public Class TrackingControl : Inherits Control
 
     Default Public Property Value(ByVal Index As Integer) As Single
         Get
-            Return L(Index)
+            Return Values(Index)
         End Get
         Set(ByVal Value As Single)
-            L(Index) = Value
+            Values(Index) = Value
 
             Invalidate()
         End Set
@@ -46,12 +46,12 @@ Public Class TrackingControl : Inherits Control
         ' When the list is full, only the newest KeepFromClearing readings are kept. With Capacity
         ' 100 and Keep 60, the 101st reading drops the 40 oldest. This needs KeepFromClearing to
         ' be below Capacity so at least one slot is freed.
-        If L.Count = L.Capacity Then
+        If Values.Count = Values.Capacity Then
             ' > Capacity - Keep
-            L.RemoveRange(0, L.Count - _KeepFromClearing)
+            Values.RemoveRange(0, Values.Count - _KeepFromClearing)
         End If
 
-        L.Add(Value)
+        Values.Add(Value)
 
         ' Moves the grid one pixel per reading to match the graph's one-pixel step. It wraps at
         ' CellSize so the offset stays below one cell.
@@ -65,20 +65,20 @@ Public Class TrackingControl : Inherits Control
 
     <DefaultValue(DefaultCapacity)> Public Property Capacity() As Integer
         Get
-            Return L.Capacity
+            Return Values.Capacity
         End Get
         Set(ByVal Value As Integer)
             If Value <= 0 Then Throw New ArgumentOutOfRangeException
 
-            If L.Capacity = Value Then Return
+            If Values.Capacity = Value Then Return
 
-            If L.Capacity < Value OrElse Value >= L.Count Then
+            If Values.Capacity < Value OrElse Value >= Values.Count Then
                 ' Increase size OR excess values can be honored
-                L.Capacity = Value
+                Values.Capacity = Value
             Else
                 ' Smaller size but excess values - adjust values
-                L.RemoveRange(0, L.Count - Value)
-                L.Capacity = Value
+                Values.RemoveRange(0, Values.Count - Value)
+                Values.Capacity = Value
             End If
             ' KeepFromClearing stays below Capacity, so a full list always frees a slot.
             If _KeepFromClearing >= Value Then _KeepFromClearing = Value - 1
@@ -95,7 +95,7 @@ Public Class TrackingControl : Inherits Control
 
             If Value < 0 Then Throw New ArgumentOutOfRangeException
 
-            If Value >= L.Capacity Then
+            If Value >= Values.Capacity Then
                 ' In the designer an out-of-range value is ignored instead of throwing.
                 If Not Me.DesignMode Then Throw New ArgumentOutOfRangeException
             Else
@@ -171,7 +171,7 @@ Public Class TrackingControl : Inherits Control
 #End Region
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-        With CObj(e.Graphics)
+        With e.Graphics
             Dim Width As Integer = Me.Width, _
                 Height As Integer = Me.Height
 
@@ -192,7 +192,7 @@ Public Class TrackingControl : Inherits Control
             Next x
 
 #Region "Paint Graph"
-            LastX = Width - L.Count
+            LastX = Width - Values.Count
             FirstX = Width - 2
             ' Maps Minimum to the bottom edge and Maximum to the top. With Height 100, Minimum 0
             ' and Maximum 100, a reading of 25 is drawn at y 75.
@@ -203,7 +203,7 @@ Public Class TrackingControl : Inherits Control
             ' drops readings older than the width can show. With fewer than two readings the loop
             ' does not run.
             For x = Math.Max(LastX, 0) To FirstX
-                .DrawLine(GraphPen, x, Height - ((L(x - LastX) - _Minimum) * VerticleScale), x + 1, Height - ((L(x - LastX + 1) - _Minimum) * VerticleScale))
+                .DrawLine(GraphPen, x, Height - ((Values(x - LastX) - _Minimum) * VerticleScale), x + 1, Height - ((Values(x - LastX + 1) - _Minimum) * VerticleScale))
             Next
 #End Region
 

@@ -81,7 +81,7 @@ Public Class Form1Tests
     Public Sub Timer1RefreshesTheReadingsAndTheChart()
         Ui.Run(Sub()
                    Dim f As Form1 = Opened()
-                   Dim chart As List(Of Single) = GetType(TrackingControl).GetField("L", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.TrackingControl1)
+                   Dim chart As List(Of Single) = GetType(TrackingControl).GetField("Values", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.TrackingControl1)
                    Dim before As Integer = chart.Count
                    f.Label6.Text = ""
                    Ui.Pump(2500)

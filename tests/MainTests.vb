@@ -172,7 +172,7 @@ Public Class MainTests
             Assert.Equal(50, MzRam.Ram_Below)
             Assert.Equal(30, MzRam.Optimization_Pause)
             Assert.Equal(0, MzRam.Optimized_Tries)
-            Assert.Equal("English", MzRam._Languuage_)
+            Assert.Equal("English", MzRam.Language)
         End Sub)
     End Sub
 
@@ -483,7 +483,7 @@ Public Class MainTests
                 Assert.True(items("English").Checked)
                 Assert.False(items.ContainsKey("NoNode"))
                 items("Tester").PerformClick()
-                Assert.Equal("Tester", MzRam._Languuage_)
+                Assert.Equal("Tester", MzRam.Language)
                 Saved("Tester", "MzRAMBooster_Language", Tools)
                 Assert.Equal("Turbo", Main.ToolStripButton3.Text)
                 Assert.Equal("Turbo", MzRam.CpuBoostToolStripMenuItem.Text)
