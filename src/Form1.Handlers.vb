@@ -11,21 +11,21 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub HowMany(ByVal Prin As Object)
         ' Free physical memory in whole MB (1048576 = 1024 * 1024 bytes), truncated by Int.
-        Dim RAMTOT As Long = Int(My.Computer.Info.AvailablePhysicalMemory / 1048576)
+        Dim freeNow As Long = Int(My.Computer.Info.AvailablePhysicalMemory / 1048576)
 
         ' If free memory dropped since Prin was taken, 1 MB is counted instead of a negative
         ' amount, so the running total never decreases. For example, Prin 1500 and now 1800 adds
         ' 300, while Prin 1500 and now 1400 adds 1.
-        If RAMTOT - Prin < 0 Then
+        If freeNow - Prin < 0 Then
             HowManyRam += 1
         Else
-            HowManyRam += (RAMTOT - Prin)
+            HowManyRam += (freeNow - Prin)
         End If
 
         NoOptimizations += 1
         Label14.Text = globs(2) & " " & HowManyRam
         Label25.Text = globs(3) & " " & NoOptimizations
-        RAMTOT = 0
+        freeNow = 0
     End Sub
 
     Private Sub NumIcon()

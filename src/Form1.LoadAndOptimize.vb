@@ -8,10 +8,10 @@ Partial Public Class Form1
         freemem = Int(My.Computer.Info.AvailablePhysicalMemory / 1024 ^ 2)
         ' Percentage of physical memory free, truncated by Int; e.g. 2048 MB free of 8192 MB gives
         ' 25.
-        Dim fremem As Integer = Int((freemem * 100) / totalmem)
+        Dim freePercent As Integer = Int((freemem * 100) / totalmem)
 
-        TrackingControl1.AddValue(fremem)
-        NotifyIcon1.Text = globs(5) & " " & freemem & " MB (" & fremem & " %)"
+        TrackingControl1.AddValue(freePercent)
+        NotifyIcon1.Text = globs(5) & " " & freemem & " MB (" & freePercent & " %)"
 
         ' Timer1 stays stopped after this tick unless OptimizeMemory runs below, because only that
         ' path calls Timer1.Start.
@@ -22,11 +22,11 @@ Partial Public Class Form1
             If ramcpu = True Then
                 ' The CPU threshold is read from the registry on every tick, so a new OptCpuVal
                 ' takes effect without a restart.
-                Dim intValueToGet As Integer = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "OptCpuVal", "20")
+                Dim CPUval As Integer = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzRAMBooster", "OptCpuVal", "20")
                 cputime = Int(perfcounter.NextValue())
                 ' With the CPU option on, the optimization is skipped while CPU load is at or
                 ' above the threshold, and pauce1 stays True so a later tick can retry.
-                If cputime < intValueToGet Then
+                If cputime < CPUval Then
                     pauce1 = False
                     OptimizeMemory()
                 End If
@@ -38,7 +38,7 @@ Partial Public Class Form1
         If RadioButton6.Checked = True Then
             NumIcon()
         End If
-        fremem = 0
+        freePercent = 0
     End Sub
 
     Private Sub Timer4_PauceBeetwen() Handles Timer4.Tick
