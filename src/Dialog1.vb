@@ -1,10 +1,5 @@
 Imports System.IO
 
-Imports System.Environment
-
-
-Imports Microsoft.Win32
-
 Public Class Dialog1
     Private Sub MeLoad() Handles Me.Load
         Dim fPath As String = Application.StartupPath & "\Languages"

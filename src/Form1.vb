@@ -1,4 +1,3 @@
-Imports System.Drawing.Graphics
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

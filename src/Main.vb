@@ -1,5 +1,4 @@
 Imports Microsoft.Win32
-Imports System.Runtime.InteropServices
 Imports System.Xml
 Imports ComponentFactory.Krypton.Toolkit
 

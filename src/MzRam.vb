@@ -1,16 +1,8 @@
 Imports System.Collections.Generic
 Imports System.Diagnostics
-Imports System.Runtime.InteropServices
-Imports Microsoft.VisualBasic.CompilerServices
 Imports System.Drawing
-Imports System.Drawing.Drawing2D
 Imports Microsoft.Win32
-Imports System.Media
-Imports System.ComponentModel
-Imports System.Security.Cryptography
-Imports System.IO
 Imports System.Windows.Forms
-Imports System.Windows.Forms.Control
 
 Public Class MzRam
 
