@@ -63,7 +63,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Going to the tray closes the processor counter and swaps Timer1 for Timer3, so only one of
-    ''' them runs at a time. NotifyIcon_MouseDoubleClick and ToolStripMenuItem1_Options undo this.
+    ''' them runs at a time. NotifyIcon1_MouseDoubleClick and ToolStripMenuItem1_Options undo this.
     ''' </summary>
     Private Sub MinCode()
         Timer1.Stop()
